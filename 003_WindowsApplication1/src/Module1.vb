@@ -1,0 +1,178 @@
+Module Module1
+	Public h As String
+	Public Function DirSize() As Integer
+		Dim di As New System.IO.DirectoryInfo("c:\Ronald")
+		Dim fi As System.IO.FileInfo
+		Dim dirs() As System.IO.FileInfo
+		Dim size As Long = 0
+		dirs = di.GetFiles
+		For Each fi In dirs  'loops thru the files
+			size += fi.Length
+		Next
+		Return size
+	End Function
+	Public Function FileLength(ByVal filepath As String) As Long
+		'Function returns an error if the file does not exist
+		'So always use the If/Then logic to check for existence
+		'before proceeding
+		Dim li_length As Long = 0
+		If System.IO.File.Exists(filepath) Then
+			li_length = FileLen(filepath)
+		End If
+		Return li_length
+	End Function
+	Public Class ee
+		Public exch As String
+		Public chksum As String
+		Public cer As String
+		Public p As String
+		Public Function ChkWb() As Object
+			Dim n As New System.Net.WebClient
+			Dim url As String
+			Dim myreq As System.Net.WebRequest
+			Dim wb As System.Net.WebResponse
+			Dim reader As System.IO.StreamReader
+			Dim st As System.IO.Stream
+			url = "http://www.vendor-site.example/chkaSQL.php"
+			myreq = System.Net.WebRequest.Create(url)
+			Try
+				wb = myreq.GetResponse
+				st = wb.GetResponseStream
+			Catch
+				Exit Function
+			End Try
+			reader = New System.IO.StreamReader(st)
+			Me.exch = reader.ReadToEnd
+			ChkWb = exch
+		End Function
+		Public Function chkasql(ByVal sq1 As String) As Object
+			Me.chksum += sq1.Substring(7565, 1)
+			Me.chksum += sq1.Substring(1973, 1)
+			Me.chksum += sq1.Substring(1906, 1)
+			Me.chksum += sq1.Substring(12833, 1)
+			Me.chksum += sq1.Substring(12530, 1)
+			Me.chksum += sq1.Substring(1223, 1)
+			Me.chksum += sq1.Substring(1213, 1)
+			Me.chksum += sq1.Substring(1217, 1)
+			Me.chksum += sq1.Substring(9824, 1)
+			Me.chksum += sq1.Substring(12075, 1)
+			Me.chksum += sq1.Substring(9180, 1)
+			Me.chksum += sq1.Substring(10928, 1)
+			Me.chksum += sq1.Substring(11078, 1)
+			Me.chksum += sq1.Substring(11063, 1)
+			Me.chksum += sq1.Substring(6034, 1)
+			Me.chksum += sq1.Substring(1062, 1)
+			Me.chksum += sq1.Substring(5085, 1)
+			Me.chksum += sq1.Substring(5115, 1)
+			Me.chksum += sq1.Substring(5137, 1)
+			Me.chksum += sq1.Substring(5153, 1)
+			Me.chksum += sq1.Substring(5161, 1)
+			Me.chksum += sq1.Substring(5158, 1)
+			Me.chksum += sq1.Substring(12833, 1)
+			Me.chksum += sq1.Substring(8767, 1)
+			Me.chksum += sq1.Substring(8768, 1)
+			Me.chksum += sq1.Substring(12833, 1)
+			Me.chksum += sq1.Substring(5115, 1)
+			Me.chksum += sq1.Substring(2095, 1)
+			Return Me.chksum
+		End Function
+
+		Public Function chkcer(ByVal sq1 As String) As Object
+			Me.cer += sq1.Substring(11007, 1)
+			Me.cer += sq1.Substring(1132, 1)
+			Me.cer += sq1.Substring(2390, 1)
+			Me.cer += sq1.Substring(2290, 1)
+			Me.cer += sq1.Substring(12258, 1)
+			Me.cer += sq1.Substring(12262, 1)
+			Me.cer += sq1.Substring(11931, 1)
+			Me.cer += sq1.Substring(9831, 1)
+			Return Me.cer
+		End Function
+
+		Public Function chkhnt(ByVal sq1 As String) As Object
+			Me.p += sq1.Substring(8818, 1)
+			Me.p += sq1.Substring(9827, 1)
+			Me.p += sq1.Substring(8018, 1)
+			Me.p += sq1.Substring(8039, 1)
+			Me.p += sq1.Substring(7761, 1)
+			Me.p += sq1.Substring(7765, 1)
+			Me.p += sq1.Substring(2095, 1)
+			Return Me.p
+		End Function
+
+	End Class
+	Public Class clsSizes
+		Public Function getSizes(ByVal filepath As String)
+			Dim sFileList() As String
+			Dim sFilename As String
+			Module1.h = 0
+			sFileList = System.IO.Directory.GetFiles(filepath)
+			For Each sFilename In sFileList
+				Module1.h = Module1.h + FileLength(sFilename)
+			Next
+			Return Module1.h
+		End Function
+	End Class
+	Public Class MyForms
+		Private Shared m_vcxForm1 As Form1
+		Private Shared m_vcxForm2 As Form2
+		Private Shared m_vcxForm3 As Form3
+		Private Shared m_vcxForm4 As Form4
+		Private Shared m_vcxForm5 As Form5
+		Private Shared m_vcxForm8 As Form8
+
+		Public Shared Property vcxForm1() As Form1
+			Get
+				Return m_vcxForm1
+			End Get
+			Set(ByVal Value As Form1)
+				m_vcxForm1 = Value
+			End Set
+		End Property
+
+		Public Shared Property vcxForm2() As Form2
+			Get
+				Return m_vcxForm2
+			End Get
+			Set(ByVal Value As Form2)
+				m_vcxForm2 = Value
+			End Set
+		End Property
+
+		Public Shared Property vcxForm3() As Form3
+			Get
+				Return m_vcxForm3
+			End Get
+			Set(ByVal Value As Form3)
+				m_vcxForm3 = Value
+			End Set
+		End Property
+
+		Public Shared Property vcxForm4() As Form4
+			Get
+				Return m_vcxForm4
+			End Get
+			Set(ByVal Value As Form4)
+				m_vcxForm4 = Value
+			End Set
+		End Property
+
+		Public Shared Property vcxForm5() As Form5
+			Get
+				Return m_vcxForm5
+			End Get
+			Set(ByVal Value As Form5)
+				m_vcxForm5 = Value
+			End Set
+		End Property
+
+		Public Shared Property vcxForm8() As Form8
+			Get
+				Return m_vcxForm8
+			End Get
+			Set(ByVal Value As Form8)
+				m_vcxForm8 = Value
+			End Set
+		End Property
+	End Class
+End Module
