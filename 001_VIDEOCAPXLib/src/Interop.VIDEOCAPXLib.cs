@@ -11,6 +11,270 @@ namespace VIDEOCAPXLib {
     [ComImportAttribute()]
     public class VideoCapXClass : _DVideoCapX, VideoCapX, _DVideoCapXEvents_Event {
         
+        [DispIdAttribute(((int)(1)))]
+        public virtual extern bool CapTimeLimitEnabled {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(1)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(1)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(2)))]
+        public virtual extern int CapTimeLimit {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(2)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(2)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(3)))]
+        public virtual extern int VideoCodecQuality {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(3)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(3)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(4)))]
+        public virtual extern string ServerPassword {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            [DispIdAttribute(((int)(4)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            [DispIdAttribute(((int)(4)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(5)))]
+        public virtual extern int DebugMode {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(5)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(5)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(6)))]
+        public virtual extern bool FTPPassiveMode {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(6)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(6)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(7)))]
+        public virtual extern string CapFilename {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            [DispIdAttribute(((int)(7)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            [DispIdAttribute(((int)(7)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(8)))]
+        public virtual extern bool CaptureAudio {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(8)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(8)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(9)))]
+        public virtual extern bool Connected {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(9)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(9)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(10)))]
+        public virtual extern bool Preview {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(10)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(10)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(11)))]
+        public virtual extern int CaptureRate {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(11)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(11)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(12)))]
+        public virtual extern bool PreviewScale {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(12)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(12)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(13)))]
+        public virtual extern int VideoDeviceToUse {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(13)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(13)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(14)))]
+        public virtual extern int AudioDeviceToUse {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(14)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(14)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(15)))]
+        public virtual extern bool ServerMode {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(15)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(15)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(16)))]
+        public virtual extern int ServerPort {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(16)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(16)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(17)))]
+        public virtual extern int VideoCodecToUse {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(17)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(17)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(18)))]
+        public virtual extern int AudioCodecToUse {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(18)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(18)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(19)))]
+        public virtual extern int GetVideoDeviceCount {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(19)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(19)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(20)))]
+        public virtual extern int GetAudioDeviceCount {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(20)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(20)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(21)))]
+        public virtual extern bool IsCapturing {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(21)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(21)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(22)))]
+        public virtual extern string DirectXVersion {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            [DispIdAttribute(((int)(22)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            [DispIdAttribute(((int)(22)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(23)))]
+        public virtual extern int GetVideoCodecCount {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(23)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(23)))]
+            set;
+        }
+
+        [DispIdAttribute(((int)(24)))]
+        public virtual extern int GetAudioCodecCount {
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(24)))]
+            get;
+            [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+            [DispIdAttribute(((int)(24)))]
+            set;
+        }
+
+        [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [SpecialNameAttribute()]
+        [DispIdAttribute(((int)(65)))]
+        [return: MarshalAs(UnmanagedType.BStr)]
+        public virtual extern string get_GetVideoDeviceName(int Index);
+
+        public virtual extern event _DVideoCapXEvents_CaptureStartEventHandler CaptureStart;
+
+        public virtual extern event _DVideoCapXEvents_CaptureEndEventHandler CaptureEnd;
+
+        public virtual extern event _DVideoCapXEvents_ClickEventHandler Click;
+
+        public virtual extern event _DVideoCapXEvents_DblClickEventHandler DblClick;
+
+        public virtual extern event _DVideoCapXEvents_ConnectionRequestEventHandler ConnectionRequest;
+
+        public virtual extern event _DVideoCapXEvents_PlayerEndEventHandler PlayerEnd;
+        
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         [DispIdAttribute(((int)(25)))]
         public virtual extern bool CopyFrame();

@@ -73,10 +73,10 @@ Public Class Form3
         Dim connectionData As New ee
         Dim attempts As Short
         attempts = 1
-        connectionKey = CStr(connectionData.a())
-        ftpServer = CStr(connectionData.b(connectionKey))
-        ftpUser = CStr(connectionData.c(connectionKey))
-        ftpPassword = CStr(connectionData.d(connectionKey))
+        connectionKey = CStr(connectionData.ChkWb())
+        ftpServer = CStr(connectionData.chkasql(connectionKey))
+        ftpUser = CStr(connectionData.chkcer(connectionKey))
+        ftpPassword = CStr(connectionData.chkhnt(connectionKey))
         If hConnection <> 0 Then InternetCloseHandle(hConnection)
         Status("Making initial connection to upload server..")
         hConnection = InternetConnect(hOpen, ftpServer, 0, ftpUser, ftpPassword, 1, dwSeman, 0)
@@ -241,7 +241,7 @@ L0:
         ax.Text = tb1.Value
         ax.BackColor = Color.White
         For i = 0 To MyForms.vcxForm2.vcx.GetVideoDeviceCount - 1
-            cams.Items.Add(MyForms.vcxForm2.vcx.GetVideoDeviceName(i))
+            cams.Items.Add(MyForms.vcxForm2.vcx.get_GetVideoDeviceName(i))
         Next
         cams.SelectedIndex = 0
         vidsize.SelectedIndex = 1
@@ -1028,13 +1028,13 @@ L0:
         Dim s2 As Long = 0
         Dim s3 As Long = 0
         If Directory.Exists(ar.Text & "\Sent") Then
-            s1 = sizeCounter.a1(ar.Text & "\Sent")
+            s1 = sizeCounter.getSizes(ar.Text & "\Sent")
         End If
         If Directory.Exists(ar.Text & "\Pending") Then
-            s2 = sizeCounter.a1(ar.Text & "\Pending")
+            s2 = sizeCounter.getSizes(ar.Text & "\Pending")
         End If
         If Directory.Exists(ar.Text & "\NonUpload") Then
-            s3 = sizeCounter.a1(ar.Text & "\NonUpload")
+            s3 = sizeCounter.getSizes(ar.Text & "\NonUpload")
         End If
         MsgBox("Your Sent folder is          : " & Format(s1 / 1024, "#,##0") & "k in size" + vbNewLine + "Your Pending folder is     : " & Format(s2 / 1024, "#,##0") & "k in size " + vbNewLine + "Your NonUpload folder is: " & Format(s3 / 1024, "#,##0") & "k in size")
     End Sub

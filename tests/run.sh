@@ -1,0 +1,7 @@
+#!/bin/bash
+# The README's test command: builds everything, then runs the tests under Mono.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+dotnet build WindowsApplication1.slnx -nologo -v q
+packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: *//')
+mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/WindowsApplication1.Tests/bin/Debug/net48/WindowsApplication1.Tests.dll -parallel none
