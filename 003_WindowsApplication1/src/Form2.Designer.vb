@@ -43,7 +43,7 @@ Partial Class Form2
 		'
 		'Form2
 		'
-		Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
 		Me.ClientSize = New System.Drawing.Size(336, 408)
 		Me.Controls.Add(Me.txtStatus)
 		Me.Controls.Add(Me.vcx)

@@ -1,11 +1,23 @@
 Module Module1
 	Public h As String
-	Public Declare Function InternetOpen Lib "wininet.dll" Alias "InternetOpenA" (ByVal sAgent As String, ByVal lAccessType As Integer, ByVal sProxyName As String, ByVal sProxyBypass As String, ByVal lFlags As Integer) As Integer
-	Public Declare Function InternetConnect Lib "wininet.dll" Alias "InternetConnectA" (ByVal hInternetSession As Integer, ByVal sServerName As String, ByVal nServerPort As Integer, ByVal sUsername As String, ByVal sPassword As String, ByVal lService As Integer, ByVal lFlags As Integer, ByVal lContext As Integer) As Integer
-	Public Declare Function InternetCloseHandle Lib "wininet.dll" (ByVal hInet As Integer) As Integer
-	Public Declare Function FtpPutFile Lib "wininet.dll" Alias "FtpPutFileA" (ByVal hFtpSession As Integer, ByVal lpszLocalFile As String, ByVal lpszRemoteFile As String, ByVal dwFlags As Integer, ByVal dwContext As Integer) As Boolean
-	Public Declare Function InternetAttemptConnect Lib "wininet.dll" (ByVal dwReserved As Integer) As Integer
-	Public Declare Function InternetGetConnectedState Lib "wininet.dll" (ByRef lpdwFlags As Integer, ByVal dwReserved As Integer) As Boolean
+	<System.Runtime.InteropServices.DllImport("wininet.dll", EntryPoint:="InternetOpenA", SetLastError:=True)> _
+	Public Function InternetOpen(ByVal sAgent As String, ByVal lAccessType As Integer, ByVal sProxyName As String, ByVal sProxyBypass As String, ByVal lFlags As Integer) As Integer
+	End Function
+	<System.Runtime.InteropServices.DllImport("wininet.dll", EntryPoint:="InternetConnectA", SetLastError:=True)> _
+	Public Function InternetConnect(ByVal hInternetSession As Integer, ByVal sServerName As String, ByVal nServerPort As Integer, ByVal sUsername As String, ByVal sPassword As String, ByVal lService As Integer, ByVal lFlags As Integer, ByVal lContext As Integer) As Integer
+	End Function
+	<System.Runtime.InteropServices.DllImport("wininet.dll", SetLastError:=True)> _
+	Public Function InternetCloseHandle(ByVal hInet As Integer) As Integer
+	End Function
+	<System.Runtime.InteropServices.DllImport("wininet.dll", EntryPoint:="FtpPutFileA", SetLastError:=True)> _
+	Public Function FtpPutFile(ByVal hFtpSession As Integer, ByVal lpszLocalFile As String, ByVal lpszRemoteFile As String, ByVal dwFlags As Integer, ByVal dwContext As Integer) As Boolean
+	End Function
+	<System.Runtime.InteropServices.DllImport("wininet.dll", SetLastError:=True)> _
+	Public Function InternetAttemptConnect(ByVal dwReserved As Integer) As Integer
+	End Function
+	<System.Runtime.InteropServices.DllImport("wininet.dll", SetLastError:=True)> _
+	Public Function InternetGetConnectedState(ByRef lpdwFlags As Integer, ByVal dwReserved As Integer) As Boolean
+	End Function
 	Public Function IsConnected() As Boolean
 		Return InternetGetConnectedState(0, 0)
 	End Function

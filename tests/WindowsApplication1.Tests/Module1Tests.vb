@@ -1,11 +1,5 @@
 Public Class Module1Tests
 
-	Private Shared Function NewFolder() As String
-		Dim dir As String = Path.Combine(Path.GetTempPath(), "wa1-" & Guid.NewGuid().ToString("N"))
-		Directory.CreateDirectory(dir)
-		Return dir
-	End Function
-
 	<Fact>
 	Public Sub FileLengthGivesTheSizeOrZeroForAMissingFile()
 		Dim dir As String = NewFolder()

@@ -1,0 +1,128 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class FreeModeTests
+	Implements IDisposable
+
+	Private ReadOnly wizard As Form3
+
+	Public Sub New()
+		Dim cameras As New Dictionary(Of String, Color())
+		cameras("A moving") = {Color.Black, Color.White}
+		cameras("B still") = {Color.Gray, Color.Gray}
+		wizard = StartForms(cameras)
+	End Sub
+
+	Public Sub Dispose() Implements IDisposable.Dispose
+		Finish()
+	End Sub
+
+	<Fact>
+	Public Sub ModePageFreeThenNextLeadsToFileSettings()
+		wizard.ai.Checked = True
+		wizard.ak.PerformClick()
+		Assert.Same(wizard.TabPage1, wizard.TabControl1.SelectedTab)
+		Assert.Equal("Non upload mode choosen", wizard.bg.Text)
+		Assert.False(wizard.am.Enabled)
+	End Sub
+
+	<Fact>
+	Public Sub FileSettingsRefusesAMissingFolderTakesAChosenOneAndShowsASavedPhoto()
+		wizard.ai.Checked = True
+		wizard.ak.PerformClick()
+		Dim startup As String = wizard.ar.Text
+		wizard.ar.Text = "/no/such/folder"
+		wizard.ar.Focus()
+		wizard.aw.Focus()
+		Pump(300)
+		Assert.Contains(Dialogs, Function(d) d.Contains("does not exist"))
+		Assert.Equal(startup, wizard.ar.Text)
+
+		Dim chosen As String = NewFolder()
+		AnswerNext(Function(dialog)
+					   wizard.af.SelectedPath = chosen
+					   CType(Field(wizard.af, "okButton"), Button).PerformClick()
+					   Return True
+				   End Function)
+		wizard.au.PerformClick()
+		Assert.Equal(chosen, wizard.ar.Text)
+
+		Directory.CreateDirectory(Path.Combine(chosen, "NonUpload"))
+		Dim photo As String = Path.Combine(chosen, "NonUpload", "photo.jpg")
+		Using image As New Bitmap(40, 30)
+			image.Save(photo, Imaging.ImageFormat.Jpeg)
+		End Using
+		AnswerNext(Function(dialog)
+					   CType(Field(wizard.ag, "fileNameComboBox"), ComboBox).Text = photo
+					   CType(Field(wizard.ag, "openSaveButton"), Button).PerformClick()
+					   Return True
+				   End Function)
+		wizard.aq.PerformClick()
+		Assert.Equal(photo, MyForms.vcxForm8.Label1.Text)
+		Assert.Equal(New Size(40, 30), MyForms.vcxForm8.PictureBox1.Image.Size)
+		Assert.Contains(Dialogs, Function(d) d.StartsWith("Form8"))
+	End Sub
+
+	<Fact>
+	Public Sub CameraPageListsTheCamerasReconnectsSetsSensitivityAndShowsTheSource()
+		Dim camera As AxVIDEOCAPXLib.AxVideoCapX = MyForms.vcxForm2.vcx
+		wizard.TabControl1.SelectedTab = wizard.TabPage2
+		Assert.Equal({"A moving", "B still"}, wizard.cams.Items.Cast(Of String)())
+		Assert.Equal(Color.Black.ToArgb(), CType(camera.BackgroundImage, Bitmap).GetPixel(1, 1).ToArgb())
+		wizard.cams.SelectedIndex = 1
+		Assert.Equal(1, camera.VideoDeviceToUse)
+		Assert.True(camera.Connected)
+		Assert.Equal(Color.Gray.ToArgb(), CType(camera.BackgroundImage, Bitmap).GetPixel(1, 1).ToArgb())
+
+		wizard.tb1.Value = 40
+		wizard.tb1.GetType().GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(wizard.tb1, {EventArgs.Empty})
+		Assert.Equal("40", wizard.ax.Text)
+
+		wizard.Command6.PerformClick()
+		Assert.Contains(Dialogs, Function(d) d.Contains("Camera: B still"))
+	End Sub
+
+	<Fact>
+	Public Sub SmsPageNextAndBack()
+		wizard.TabControl1.SelectedTab = wizard.TabPage5
+		wizard.bc.PerformClick()
+		Assert.Same(wizard.TabPage3, wizard.TabControl1.SelectedTab)
+		wizard.TabControl1.SelectedTab = wizard.TabPage5
+		wizard.bb.PerformClick()
+		Assert.Same(wizard.TabPage2, wizard.TabControl1.SelectedTab)
+	End Sub
+
+	<Fact>
+	Public Sub MonitoringInFreeModePhotographsMotionAndRegularlyThenReportsTheFolders()
+		Dim folder As String = NewFolder()
+		wizard.ai.Checked = True
+		wizard.ak.PerformClick()
+		wizard.ar.Text = folder
+		wizard.vidsize.SelectedIndex = 0
+		wizard.TabControl1.SelectedTab = wizard.TabPage3
+		wizard.bf.PerformClick()
+		Assert.Contains(Dialogs, Function(d) d.StartsWith("Form6: Motion Detection will begin in 10 seconds"))
+		Assert.Equal("STOP", wizard.bf.Text)
+		Assert.Equal(21600000, wizard.ad.Interval)
+		Pump(1300)
+		Dim photos As String() = Directory.GetFiles(Path.Combine(folder, "NonUpload"))
+		Assert.InRange(photos.Length, 2, 3)
+		Using photo As Image = Image.FromFile(photos(0))
+			Assert.Equal(New Size(160, 120), photo.Size)
+			Assert.Equal(Imaging.ImageFormat.Jpeg.Guid, photo.RawFormat.Guid)
+		End Using
+
+		wizard.cams.SelectedIndex = 1
+		Pump(1000)
+		Assert.Equal(photos.Length, Directory.GetFiles(Path.Combine(folder, "NonUpload")).Length)
+		wizard.ad.GetType().GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(wizard.ad, {EventArgs.Empty})
+		Assert.Equal(photos.Length + 1, Directory.GetFiles(Path.Combine(folder, "NonUpload")).Length)
+
+		wizard.bf.PerformClick()
+		Assert.Equal("BEGIN MONITORING", wizard.bf.Text)
+		Assert.Contains(Dialogs, Function(d) d.Contains("Your NonUpload folder is: ") And d.Contains("Your Sent folder is          : 0k"))
+		Dim log As String = MyForms.vcxForm2.txtStatus.Text
+		Assert.Contains("Awaiting motion detection..", log)
+		Assert.Contains("Taking Regular Check Photo", log)
+		Assert.Contains("Stopped.", log)
+	End Sub
+End Class
