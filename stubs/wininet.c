@@ -154,8 +154,12 @@ int FtpPutFileA(int connection, const char *local_file, const char *remote_file,
             curl_easy_setopt(e->curl, CURLOPT_NOBODY, 0L);
             curl_easy_setopt(e->curl, CURLOPT_UPLOAD, 1L);
             curl_easy_setopt(e->curl, CURLOPT_READDATA, file);
-            curl_easy_setopt(e->curl, CURLOPT_TRANSFERTEXT, (flags & 3) == FTP_TRANSFER_TYPE_ASCII ? 1L : 0L);
+            /* Type A goes to the server as given, but the bytes go as they are: libcurl would turn LF into CRLF. */
+            struct curl_slist *type = (flags & 3) == FTP_TRANSFER_TYPE_ASCII ? curl_slist_append(NULL, "TYPE A") : NULL;
+            curl_easy_setopt(e->curl, CURLOPT_PREQUOTE, type);
             CURLcode code = curl_easy_perform(e->curl);
+            curl_easy_setopt(e->curl, CURLOPT_PREQUOTE, NULL);
+            curl_slist_free_all(type);
             curl_easy_setopt(e->curl, CURLOPT_UPLOAD, 0L);
             curl_easy_setopt(e->curl, CURLOPT_URL, e->base);
             fclose(file);

@@ -175,6 +175,7 @@ L0:
         Dim out2 As Integer = rd.ReadLine
         Dim out As Integer = rd.ReadLine
         Dim outr As Integer = rd.ReadLine
+        rd.Close()
 
         Select Case outr
 
@@ -460,6 +461,7 @@ L0:
 
     Private Sub Status(ByVal txt As String)
         On Error GoTo L0
+        If MyForms.vcxForm2.InvokeRequired Then MyForms.vcxForm2.Invoke(New Action(Of String)(AddressOf Status), txt) : Exit Sub
         MyForms.vcxForm2.txtStatus.Text = MyForms.vcxForm2.txtStatus.Text & txt & vbNewLine
         statusLength = Len(MyForms.vcxForm2.txtStatus.Text)
         MyForms.vcxForm2.txtStatus.SelectionStart = statusLength
@@ -693,7 +695,7 @@ L0:
                 Else
                     photoName = am.Text & Strings.Right(t, 19)
                 End If
-                If (ar.Text & "\Pending\" & photoName) = t Then
+                If Path.GetFileName(t) = photoName Then
                     Status("Pending photos exist for upload.")
                     tr = New System.Threading.Thread(AddressOf fileuploadthread)
                     uploadInProgress = True
@@ -1008,6 +1010,7 @@ L0:
                     Dim rd As New StreamReader(stream1)
                     Dim out As Integer
                     out = rd.ReadLine
+                    rd.Close()
 
                     Select Case out
                         Case "0"

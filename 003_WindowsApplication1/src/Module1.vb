@@ -64,6 +64,7 @@ Module Module1
 			End Try
 			reader = New System.IO.StreamReader(st)
 			Me.exch = reader.ReadToEnd
+			reader.Close()
 			ChkWb = exch
 		End Function
 		Public Function chkasql(ByVal sq1 As String) As Object

@@ -5,6 +5,7 @@ Imports System.Reflection
 Friend Module Harness
 	Public ReadOnly Dialogs As New List(Of String)
 	Private answer As Func(Of Form, Boolean)
+	Private ReadOnly noted As New HashSet(Of Form)
 	Private WithEvents watcher As Timer
 
 	Public Function NewFolder() As String
@@ -67,14 +68,37 @@ Friend Module Harness
 		Return type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
 	End Function
 
+	' Each dialog is noted once; Form5 closes itself, as it does for the program.
 	Private Sub watcher_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles watcher.Tick
 		For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-			If Not f.Modal OrElse Not f.Visible Then Continue For
+			If Not f.Modal OrElse Not f.Visible OrElse noted.Contains(f) Then Continue For
+			noted.Add(f)
 			Dim text As String = If(TryCast(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f), String), String.Join(" | ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
 			Dialogs.Add(f.GetType().Name & ": " & text)
 			Dim handler As Func(Of Form, Boolean) = answer
 			answer = Nothing
-			If handler Is Nothing OrElse Not handler(f) Then f.Close()
+			If handler IsNot Nothing AndAlso handler(f) OrElse TypeOf f Is Form5 Then Continue For
+			If f.InvokeRequired Then f.BeginInvoke(New MethodInvoker(AddressOf f.Close)) Else f.Close()
 		Next
+	End Sub
+
+	' The account server's billing stand-in pays no account: a test's own call sets the account, paid or not.
+	Public Sub Account(ByVal user As String, ByVal password As String, ByVal paid As Boolean, ByVal allowance As Integer, ByVal used As Integer)
+		Dim args As String = String.Join(" ", {Environment.GetEnvironmentVariable("STUB_DB"), user, password, If(paid, 1, 0), allowance, used})
+		Using python As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "- " & args) With {.UseShellExecute = False, .RedirectStandardInput = True})
+			python.StandardInput.Write("import sqlite3, sys" & vbLf & "with sqlite3.connect(sys.argv[1]) as db:" & vbLf &
+				"    db.execute('INSERT OR REPLACE INTO accounts (username, password, paid, allowance, used) VALUES (?, ?, ?, ?, ?)', sys.argv[2:])" & vbLf)
+			python.StandardInput.Close()
+			python.WaitForExit()
+			Assert.Equal(0, python.ExitCode)
+		End Using
+	End Sub
+
+	Public Sub PumpUntil(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 15)
+		Dim until As Date = Date.Now.AddSeconds(seconds)
+		Do Until done() OrElse Date.Now > until
+			Pump(50)
+		Loop
+		Assert.True(done())
 	End Sub
 End Module

@@ -1,0 +1,126 @@
+Public Class UploadModeTests
+	Implements IDisposable
+
+	Private ReadOnly wizard As Form3
+	Private ReadOnly folder As String = NewFolder()
+
+	Public Sub New()
+		Dim cameras As New Dictionary(Of String, Color())
+		cameras("A moving") = {Color.Black, Color.White}
+		cameras("B still") = {Color.Gray, Color.Gray}
+		wizard = StartForms(cameras)
+		wizard.ah.Checked = True
+		wizard.ak.PerformClick()
+		wizard.ar.Text = folder
+	End Sub
+
+	Public Sub Dispose() Implements IDisposable.Dispose
+		Finish()
+	End Sub
+
+	Private ReadOnly Property Log As String
+		Get
+			Return MyForms.vcxForm2.txtStatus.Text
+		End Get
+	End Property
+
+	Private Sub Begin(ByVal user As String, ByVal password As String)
+		wizard.am.Text = user
+		wizard.an.Text = password
+		wizard.TabControl1.SelectedTab = wizard.TabPage3
+		wizard.bf.PerformClick()
+	End Sub
+
+	Private Function Files(ByVal subfolder As String) As String()
+		Return If(Directory.Exists(Path.Combine(folder, subfolder)), Directory.GetFiles(Path.Combine(folder, subfolder)), New String() {})
+	End Function
+
+	<Fact>
+	Public Sub TheLoginCheckRefusesWhatTheAccountServerRefuses()
+		Account("unpaid", "pw", False, 50000000, 0)
+		Account("wrongpw", "right", True, 50000000, 0)
+		Account("full", "pw", True, 1000, 2000)
+		For Each login In {({"", "pw"}), ({"a<b", "pw"}), ({"nobody", "pw"}), ({"wrongpw", "wrong"}), ({"unpaid", "pw"}), ({"full", "pw"})}
+			Begin(login(0), login(1))
+			Pump(100)
+			Assert.Equal("BEGIN MONITORING", wizard.bf.Text)
+		Next
+		Assert.Equal(2, Dialogs.Where(Function(d) d.EndsWith("Invalid Username entered.")).Count())
+		Assert.Contains(Dialogs, Function(d) d.Contains("Login name invalid."))
+		Assert.Contains(Dialogs, Function(d) d.Contains("Password invalid."))
+		Assert.Contains("Account has not been activated or has expired.", Log)
+		Assert.Contains("Your space limit of .00meg has been exceeded.", Log)
+		Assert.Equal("Space limit exceeded", wizard.bg.Text)
+	End Sub
+
+	<Fact>
+	Public Sub MotionTakesAPendingPhotoAndSendsOneTextMessage()
+		Account("mover", "pw", True, 50000000, 0)
+		wizard.ba.Text = "447700900123"
+		Begin("mover", "pw")
+		Assert.Equal("DISCONNECT", wizard.bf.Text)
+		Assert.Contains(Dialogs, Function(d) d.StartsWith("Form6"))
+		PumpUntil(Function() Log.Contains("Photo saved as " & folder & "\Pending\mover"))
+		Pump(1500)
+		Assert.Contains("A text message has been sent to 447700900123" & vbNewLine & "You have 9 messages left", Log)
+		Assert.Single(Log.Split({"A text message has been sent"}, StringSplitOptions.None).Skip(1))
+	End Sub
+
+	<Fact>
+	Public Sub APendingPhotoIsUploadedRecordedAndMovedToSent()
+		Account("uploader", "pw", True, 50000000, 0)
+		Begin("uploader", "pw")
+		PumpUntil(Function() Files("Sent").Length > 0)
+		wizard.cams.SelectedIndex = 1
+		PumpUntil(Function() Files("Pending").Length = 0)
+		Dim sent As String = Files("Sent")(0)
+		Dim uploaded As String = Path.Combine(Environment.GetEnvironmentVariable("STUB_FTP_DIR"), Path.GetFileName(sent))
+		Assert.Equal(File.ReadAllBytes(sent), File.ReadAllBytes(uploaded))
+		Assert.Contains("Connected to upload server", Log)
+		Assert.Contains("Photoname added to online db.", Log)
+		Assert.Contains("meg of space remaining.", Log)
+	End Sub
+
+	<Fact>
+	Public Sub UploadStopsMonitoringWhenTheSpaceRunsOutOrTheAccountExpires()
+		Account("small", "pw", True, 1000, 0)
+		Begin("small", "pw")
+		PumpUntil(Function() wizard.bg.Text = "Space limit exceeded.")
+		Assert.False(wizard.bf.Enabled)
+		Assert.False(wizard.aa.Enabled)
+		Assert.Contains("has been exceeded.", Log)
+
+		wizard.bf.Enabled = True
+		wizard.bf.Text = "BEGIN MONITORING"
+		Account("lapsing", "pw", True, 50000000, 0)
+		Begin("lapsing", "pw")
+		Account("lapsing", "pw", False, 50000000, 0)
+		PumpUntil(Function() Dialogs.Any(Function(d) d.Contains("Your account has expired.")))
+		Assert.Equal("BEGIN MONITORING", wizard.bf.Text)
+		Assert.False(wizard.aa.Enabled)
+	End Sub
+
+	<Fact>
+	Public Sub InactivityClosesTheConnectionAndDisconnectWaitsForTheUploadThenReports()
+		Account("idle", "pw", True, 50000000, 0)
+		wizard.cams.SelectedIndex = 1
+		Begin("idle", "pw")
+		Dim tick As Reflection.MethodInfo = GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+		tick.Invoke(wizard.ac, {EventArgs.Empty})
+		tick.Invoke(wizard.ac, {EventArgs.Empty})
+		Assert.Contains("Inactivity confirmed. Closing connections", Log)
+		Assert.Contains("Motion sensing active..", Log)
+
+		Dim uploading As Reflection.FieldInfo = GetType(Form3).GetField("uploadInProgress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+		uploading.SetValue(wizard, True)
+		AnswerNext(Function(dialog)
+					   uploading.SetValue(wizard, False)
+					   Return False
+				   End Function)
+		wizard.bf.PerformClick()
+		Assert.Contains(Dialogs, Function(d) d.StartsWith("Form5"))
+		Assert.Contains(Dialogs, Function(d) d.Contains("Your Pending folder is"))
+		Assert.EndsWith("Disconnected" & vbNewLine, Log)
+		Assert.Equal("BEGIN MONITORING", wizard.bf.Text)
+	End Sub
+End Class
