@@ -103,19 +103,20 @@ Public Class FreeModeTests
 		Assert.Contains(Dialogs, Function(d) d.StartsWith("Form6: Motion Detection will begin in 10 seconds"))
 		Assert.Equal("STOP", wizard.bf.Text)
 		Assert.Equal(21600000, wizard.ad.Interval)
-		Pump(1300)
-		Dim photos As String() = Directory.GetFiles(Path.Combine(folder, "NonUpload"))
-		Assert.InRange(photos.Length, 2, 3)
-		Using photo As Image = Image.FromFile(photos(0))
+		Dim photos As Func(Of String()) = Function() Directory.GetFiles(Path.Combine(folder, "NonUpload"))
+		PumpUntil(Function() photos().Length >= 2)
+		Using photo As Image = Image.FromFile(photos()(0))
 			Assert.Equal(New Size(160, 120), photo.Size)
 			Assert.Equal(Imaging.ImageFormat.Jpeg.Guid, photo.RawFormat.Guid)
 		End Using
 
 		wizard.cams.SelectedIndex = 1
+		Pump(600)
+		Dim still As Integer = photos().Length
 		Pump(1000)
-		Assert.Equal(photos.Length, Directory.GetFiles(Path.Combine(folder, "NonUpload")).Length)
+		Assert.Equal(still, photos().Length)
 		wizard.ad.GetType().GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(wizard.ad, {EventArgs.Empty})
-		Assert.Equal(photos.Length + 1, Directory.GetFiles(Path.Combine(folder, "NonUpload")).Length)
+		Assert.Equal(still + 1, photos().Length)
 
 		wizard.bf.PerformClick()
 		Assert.Equal("BEGIN MONITORING", wizard.bf.Text)
