@@ -36,6 +36,28 @@ Public Class UploadModeTests
 	End Function
 
 	<Fact>
+	Public Sub LoginPageRefusesAngleBracketsGoesOnOtherwiseAndGoesBack()
+		For Each login In {({"bob<x", "pw1"}), ({"bob", "pw>1"})}
+			wizard.am.Text = login(0)
+			wizard.an.Text = login(1)
+			wizard.ap.PerformClick()
+			Assert.Same(wizard.TabPage0, wizard.TabControl1.SelectedTab)
+			Assert.Equal("", wizard.am.Text & wizard.an.Text)
+		Next
+		Assert.Equal(2, Dialogs.Where(Function(d) d.EndsWith("Invalid Username entered.")).Count())
+		For Each login In {({"carol", ""}), ({"carol", "secret9"})}
+			wizard.TabControl1.SelectedTab = wizard.TabPage0
+			wizard.am.Text = login(0)
+			wizard.an.Text = login(1)
+			wizard.ap.PerformClick()
+			Assert.Same(wizard.TabPage1, wizard.TabControl1.SelectedTab)
+		Next
+		wizard.TabControl1.SelectedTab = wizard.TabPage0
+		wizard.ao.PerformClick()
+		Assert.Same(wizard.TabPage4, wizard.TabControl1.SelectedTab)
+	End Sub
+
+	<Fact>
 	Public Sub TheLoginCheckRefusesWhatTheAccountServerRefuses()
 		Account("unpaid", "pw", False, 50000000, 0)
 		Account("wrongpw", "right", True, 50000000, 0)
