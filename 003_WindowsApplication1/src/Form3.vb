@@ -98,7 +98,7 @@ L0:
     End Sub
 
     Private Sub TakePendingPhoto()
-        photoName = am.Text & Format(Now, "ddMMMyyyyHHmmss") & ".jpg"
+        Dim photoName As String = am.Text & Format(Now, "ddMMMyyyyHHmmss") & ".jpg"
         MyForms.vcxForm2.vcx.SaveFrameJPG(ar.Text & "\Pending\" & photoName, 95)
         Status("Photo taken at " & photoName)
         Status("Photo saved as " & ar.Text & "\Pending\" & photoName)
@@ -198,6 +198,7 @@ L0:
         If out2 = 0 Then
             Status("Error writing space allocations.")
 
+            uploadInProgress = False
             CloseConnections()
             fileupdate = False
             Exit Function

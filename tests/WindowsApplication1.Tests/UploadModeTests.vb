@@ -101,6 +101,19 @@ Public Class UploadModeTests
 		Assert.Contains("Connected to upload server", Log)
 		Assert.Contains("Photoname added to online db.", Log)
 		Assert.Contains("meg of space remaining.", Log)
+
+		' A photo taken while an upload waits on the window keeps its own name, and each photo reaches the server.
+		Dim before As Integer = Files("Sent").Length
+		Dim tick As Reflection.MethodInfo = GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+		Threading.Thread.Sleep(1000)
+		tick.Invoke(wizard.ad, {EventArgs.Empty})
+		tick.Invoke(wizard.ab, {EventArgs.Empty})
+		Threading.Thread.Sleep(2000)
+		tick.Invoke(wizard.ad, {EventArgs.Empty})
+		PumpUntil(Function() Files("Sent").Length = before + 2 AndAlso Files("Pending").Length = 0)
+		For Each sent In Files("Sent")
+			Assert.Equal(File.ReadAllBytes(sent), File.ReadAllBytes(Path.Combine(Environment.GetEnvironmentVariable("STUB_FTP_DIR"), Path.GetFileName(sent))))
+		Next
 	End Sub
 
 	<Fact>
@@ -120,6 +133,14 @@ Public Class UploadModeTests
 		PumpUntil(Function() Dialogs.Any(Function(d) d.Contains("Your account has expired.")))
 		Assert.Equal("BEGIN MONITORING", wizard.bf.Text)
 		Assert.False(wizard.aa.Enabled)
+
+		Account("nospace", "pw", True, 0, 0)
+		Begin("nospace", "pw")
+		PumpUntil(Function() Log.Contains("Error writing space allocations."))
+		PumpUntil(Function() Log.EndsWith("Disconnected" & vbNewLine & "A problem occured when attempting to add filename to database" & vbNewLine))
+		Assert.Equal("BEGIN MONITORING", wizard.bf.Text)
+		Assert.False(wizard.aa.Enabled)
+		Assert.DoesNotContain(Dialogs, Function(d) d.StartsWith("Form5"))
 	End Sub
 
 	<Fact>
