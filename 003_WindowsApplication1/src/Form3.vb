@@ -98,7 +98,7 @@ L0:
     End Sub
 
     Private Sub TakePendingPhoto()
-        Dim photoName As String = am.Text & Format(Now, "ddMMMyyyyHHmmss") & ".jpg"
+        Dim photoName As String = am.Text & Now.ToString("ddMMMyyyyHHmmss", Globalization.CultureInfo.InvariantCulture) & ".jpg"
         MyForms.vcxForm2.vcx.SaveFrameJPG(ar.Text & "\Pending\" & photoName, 95)
         Status("Photo taken at " & photoName)
         Status("Photo saved as " & ar.Text & "\Pending\" & photoName)

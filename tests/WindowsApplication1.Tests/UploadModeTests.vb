@@ -3,6 +3,7 @@ Public Class UploadModeTests
 
 	Private ReadOnly wizard As Form3
 	Private ReadOnly folder As String = NewFolder()
+	Private ReadOnly culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
 	Public Sub New()
 		Dim cameras As New Dictionary(Of String, Color())
@@ -16,6 +17,7 @@ Public Class UploadModeTests
 
 	Public Sub Dispose() Implements IDisposable.Dispose
 		Finish()
+		Threading.Thread.CurrentThread.CurrentCulture = culture
 	End Sub
 
 	Private ReadOnly Property Log As String
@@ -90,6 +92,8 @@ Public Class UploadModeTests
 
 	<Fact>
 	Public Sub APendingPhotoIsUploadedRecordedAndMovedToSent()
+		' Month names of other lengths than three letters.
+		Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
 		Account("uploader", "pw", True, 50000000, 0)
 		Begin("uploader", "pw")
 		PumpUntil(Function() Files("Sent").Length > 0)
