@@ -3,8 +3,8 @@
 # stubs/data), then starts the program under Mono (under a new Xvfb display when there is none).
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build 003_WindowsApplication1/src/WindowsApplication1.vbproj -nologo -v q
+dotnet build src/WindowsApplication1/WindowsApplication1.vbproj -nologo -v q
 export STUB_DATA="$PWD/stubs/data" VIDEOCAPX_CAMERAS="${VIDEOCAPX_CAMERAS:-$PWD/stubs/VideoCapX/cameras}"
 . stubs/env.sh
-cd 003_WindowsApplication1/src/bin/Debug/net48
+cd src/WindowsApplication1/bin/Debug/net48
 mono WindowsApplication1.exe

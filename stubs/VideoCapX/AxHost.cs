@@ -1,5 +1,5 @@
 // Stand-in for the ActiveX hosting of Windows Forms' AxHost, which Mono lacks (see README).
-// 002's project takes this file in only when not building on Windows: AxVideoCapX then derives from this class,
+// AxVIDEOCAPXLib's project takes this file in only when not building on Windows: AxVideoCapX then derives from this class,
 // which, when its window is made, creates the control that its CLSID names and attaches it as a real host does.
 namespace AxVIDEOCAPXLib
 {
