@@ -26,64 +26,64 @@ Partial Class Form3
     Public WithEvents Label5 As System.Windows.Forms.Label
     Public WithEvents Label4 As System.Windows.Forms.Label
     Public WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents aa As System.Windows.Forms.Timer
-    Friend WithEvents tb1 As System.Windows.Forms.TrackBar
+    Friend WithEvents uploadMotionTimer As System.Windows.Forms.Timer
+    Friend WithEvents sensitivityBar As System.Windows.Forms.TrackBar
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents ax As System.Windows.Forms.TextBox
-    Public WithEvents an As System.Windows.Forms.TextBox
+    Friend WithEvents sensitivityBox As System.Windows.Forms.TextBox
+    Public WithEvents passwordBox As System.Windows.Forms.TextBox
     Public WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
-    Public WithEvents am As System.Windows.Forms.TextBox
-    Public WithEvents bf As System.Windows.Forms.Button
-    Public WithEvents au As System.Windows.Forms.Button
+    Public WithEvents usernameBox As System.Windows.Forms.TextBox
+    Public WithEvents monitorButton As System.Windows.Forms.Button
+    Public WithEvents changeFolderButton As System.Windows.Forms.Button
     Public WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents ae As System.Windows.Forms.Timer
+    Friend WithEvents nonUploadMotionTimer As System.Windows.Forms.Timer
     Public WithEvents Label10 As System.Windows.Forms.Label
-    Public WithEvents ar As System.Windows.Forms.TextBox
-    Friend WithEvents ap As System.Windows.Forms.Button
-    Friend WithEvents az As System.Windows.Forms.Button
-    Friend WithEvents aw As System.Windows.Forms.Button
-    Friend WithEvents al As System.Windows.Forms.Button
-    Friend WithEvents av As System.Windows.Forms.Button
-    Friend WithEvents ay As System.Windows.Forms.Button
+    Public WithEvents saveFolderBox As System.Windows.Forms.TextBox
+    Friend WithEvents loginNextButton As System.Windows.Forms.Button
+    Friend WithEvents cameraNextButton As System.Windows.Forms.Button
+    Friend WithEvents fileSettingsNextButton As System.Windows.Forms.Button
+    Friend WithEvents createAccountButton As System.Windows.Forms.Button
+    Friend WithEvents fileSettingsBackButton As System.Windows.Forms.Button
+    Friend WithEvents cameraBackButton As System.Windows.Forms.Button
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
-    Friend WithEvents be As System.Windows.Forms.Button
+    Friend WithEvents monitorBackButton As System.Windows.Forms.Button
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents af As System.Windows.Forms.FolderBrowserDialog
-    Friend WithEvents ai As System.Windows.Forms.RadioButton
+    Friend WithEvents saveFolderDialog As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents freeModeRadio As System.Windows.Forms.RadioButton
     Friend WithEvents TabPage0 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
-    Friend WithEvents bb As System.Windows.Forms.Button
+    Friend WithEvents smsBackButton As System.Windows.Forms.Button
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
-    Friend WithEvents ao As System.Windows.Forms.Button
+    Friend WithEvents loginBackButton As System.Windows.Forms.Button
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents bg As System.Windows.Forms.Label
+    Friend WithEvents loginStatusLabel As System.Windows.Forms.Label
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
-    Friend WithEvents ab As System.Windows.Forms.Timer
-    Public WithEvents bd As System.Windows.Forms.ComboBox
-    Friend WithEvents aj As System.Windows.Forms.Button
-    Friend WithEvents ac As System.Windows.Forms.Timer
-    Friend WithEvents ad As System.Windows.Forms.Timer
+    Friend WithEvents pendingUploadTimer As System.Windows.Forms.Timer
+    Public WithEvents photoIntervalBox As System.Windows.Forms.ComboBox
+    Friend WithEvents closeButton As System.Windows.Forms.Button
+    Friend WithEvents inactivityTimer As System.Windows.Forms.Timer
+    Friend WithEvents regularPhotoTimer As System.Windows.Forms.Timer
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
-    Friend WithEvents bc As System.Windows.Forms.Button
-    Friend WithEvents ak As System.Windows.Forms.Button
+    Friend WithEvents smsNextButton As System.Windows.Forms.Button
+    Friend WithEvents modeNextButton As System.Windows.Forms.Button
     Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
-    Public WithEvents ba As System.Windows.Forms.TextBox
+    Public WithEvents phoneNumberBox As System.Windows.Forms.TextBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
-    Friend WithEvents ah As System.Windows.Forms.RadioButton
+    Friend WithEvents uploadModeRadio As System.Windows.Forms.RadioButton
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
-    Friend WithEvents aq As System.Windows.Forms.Button
-    Friend WithEvents ag As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents viewPhotosButton As System.Windows.Forms.Button
+    Friend WithEvents viewPhotoDialog As System.Windows.Forms.OpenFileDialog
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Form3))
@@ -92,38 +92,38 @@ Partial Class Form3
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.ai = New System.Windows.Forms.RadioButton()
-        Me.ah = New System.Windows.Forms.RadioButton()
+        Me.freeModeRadio = New System.Windows.Forms.RadioButton()
+        Me.uploadModeRadio = New System.Windows.Forms.RadioButton()
         Me.PictureBox5 = New System.Windows.Forms.PictureBox()
-        Me.aj = New System.Windows.Forms.Button()
-        Me.ak = New System.Windows.Forms.Button()
+        Me.closeButton = New System.Windows.Forms.Button()
+        Me.modeNextButton = New System.Windows.Forms.Button()
         Me.TabPage0 = New System.Windows.Forms.TabPage()
-        Me.al = New System.Windows.Forms.Button()
+        Me.createAccountButton = New System.Windows.Forms.Button()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
-        Me.ao = New System.Windows.Forms.Button()
-        Me.ap = New System.Windows.Forms.Button()
+        Me.loginBackButton = New System.Windows.Forms.Button()
+        Me.loginNextButton = New System.Windows.Forms.Button()
         Me.Label14 = New System.Windows.Forms.Label()
-        Me.am = New System.Windows.Forms.TextBox()
+        Me.usernameBox = New System.Windows.Forms.TextBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.an = New System.Windows.Forms.TextBox()
+        Me.passwordBox = New System.Windows.Forms.TextBox()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.aq = New System.Windows.Forms.Button()
+        Me.viewPhotosButton = New System.Windows.Forms.Button()
         Me.Label11 = New System.Windows.Forms.Label()
-        Me.av = New System.Windows.Forms.Button()
-        Me.aw = New System.Windows.Forms.Button()
-        Me.au = New System.Windows.Forms.Button()
-        Me.ar = New System.Windows.Forms.TextBox()
+        Me.fileSettingsBackButton = New System.Windows.Forms.Button()
+        Me.fileSettingsNextButton = New System.Windows.Forms.Button()
+        Me.changeFolderButton = New System.Windows.Forms.Button()
+        Me.saveFolderBox = New System.Windows.Forms.TextBox()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.Label7 = New System.Windows.Forms.Label()
-        Me.ay = New System.Windows.Forms.Button()
-        Me.az = New System.Windows.Forms.Button()
-        Me.ax = New System.Windows.Forms.TextBox()
+        Me.cameraBackButton = New System.Windows.Forms.Button()
+        Me.cameraNextButton = New System.Windows.Forms.Button()
+        Me.sensitivityBox = New System.Windows.Forms.TextBox()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
-        Me.tb1 = New System.Windows.Forms.TrackBar()
+        Me.sensitivityBar = New System.Windows.Forms.TrackBar()
         Me.Command6 = New System.Windows.Forms.Button()
         Me.vidsize = New System.Windows.Forms.ComboBox()
         Me.cams = New System.Windows.Forms.ComboBox()
@@ -131,34 +131,34 @@ Partial Class Form3
         Me.Label4 = New System.Windows.Forms.Label()
         Me.TabPage5 = New System.Windows.Forms.TabPage()
         Me.Label16 = New System.Windows.Forms.Label()
-        Me.ba = New System.Windows.Forms.TextBox()
-        Me.bc = New System.Windows.Forms.Button()
-        Me.bb = New System.Windows.Forms.Button()
+        Me.phoneNumberBox = New System.Windows.Forms.TextBox()
+        Me.smsNextButton = New System.Windows.Forms.Button()
+        Me.smsBackButton = New System.Windows.Forms.Button()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.Label13 = New System.Windows.Forms.Label()
         Me.PictureBox6 = New System.Windows.Forms.PictureBox()
         Me.TabPage3 = New System.Windows.Forms.TabPage()
         Me.PictureBox4 = New System.Windows.Forms.PictureBox()
-        Me.bg = New System.Windows.Forms.Label()
+        Me.loginStatusLabel = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
-        Me.be = New System.Windows.Forms.Button()
+        Me.monitorBackButton = New System.Windows.Forms.Button()
         Me.Label10 = New System.Windows.Forms.Label()
-        Me.bd = New System.Windows.Forms.ComboBox()
-        Me.bf = New System.Windows.Forms.Button()
-        Me.aa = New System.Windows.Forms.Timer(Me.components)
-        Me.af = New System.Windows.Forms.FolderBrowserDialog()
-        Me.ab = New System.Windows.Forms.Timer(Me.components)
-        Me.ac = New System.Windows.Forms.Timer(Me.components)
-        Me.ad = New System.Windows.Forms.Timer(Me.components)
-        Me.ae = New System.Windows.Forms.Timer(Me.components)
-        Me.ag = New System.Windows.Forms.OpenFileDialog()
+        Me.photoIntervalBox = New System.Windows.Forms.ComboBox()
+        Me.monitorButton = New System.Windows.Forms.Button()
+        Me.uploadMotionTimer = New System.Windows.Forms.Timer(Me.components)
+        Me.saveFolderDialog = New System.Windows.Forms.FolderBrowserDialog()
+        Me.pendingUploadTimer = New System.Windows.Forms.Timer(Me.components)
+        Me.inactivityTimer = New System.Windows.Forms.Timer(Me.components)
+        Me.regularPhotoTimer = New System.Windows.Forms.Timer(Me.components)
+        Me.nonUploadMotionTimer = New System.Windows.Forms.Timer(Me.components)
+        Me.viewPhotoDialog = New System.Windows.Forms.OpenFileDialog()
         Me.TabControl1.SuspendLayout()
         Me.TabPage4.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         Me.TabPage0.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         Me.TabPage2.SuspendLayout()
-        CType(Me.tb1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.sensitivityBar, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TabPage5.SuspendLayout()
         Me.TabPage3.SuspendLayout()
         Me.SuspendLayout()
@@ -188,8 +188,8 @@ Partial Class Form3
         Me.TabPage4.Controls.Add(Me.Label1)
         Me.TabPage4.Controls.Add(Me.GroupBox1)
         Me.TabPage4.Controls.Add(Me.PictureBox5)
-        Me.TabPage4.Controls.Add(Me.aj)
-        Me.TabPage4.Controls.Add(Me.ak)
+        Me.TabPage4.Controls.Add(Me.closeButton)
+        Me.TabPage4.Controls.Add(Me.modeNextButton)
         Me.TabPage4.Location = New System.Drawing.Point(4, 34)
         Me.TabPage4.Name = "TabPage4"
         Me.TabPage4.Size = New System.Drawing.Size(394, 314)
@@ -217,35 +217,35 @@ Partial Class Form3
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.ai)
-        Me.GroupBox1.Controls.Add(Me.ah)
+        Me.GroupBox1.Controls.Add(Me.freeModeRadio)
+        Me.GroupBox1.Controls.Add(Me.uploadModeRadio)
         Me.GroupBox1.Location = New System.Drawing.Point(18, 152)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(360, 86)
         Me.GroupBox1.TabIndex = 66
         Me.GroupBox1.TabStop = False
         '
-        'ai
+        'freeModeRadio
         '
-        Me.ai.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.ai.Checked = True
-        Me.ai.Location = New System.Drawing.Point(12, 44)
-        Me.ai.Name = "ai"
-        Me.ai.Size = New System.Drawing.Size(338, 16)
-        Me.ai.TabIndex = 68
-        Me.ai.TabStop = True
-        Me.ai.Text = "FREE - I  want to save any photos to my pc's hard drive"
+        Me.freeModeRadio.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.freeModeRadio.Checked = True
+        Me.freeModeRadio.Location = New System.Drawing.Point(12, 44)
+        Me.freeModeRadio.Name = "freeModeRadio"
+        Me.freeModeRadio.Size = New System.Drawing.Size(338, 16)
+        Me.freeModeRadio.TabIndex = 68
+        Me.freeModeRadio.TabStop = True
+        Me.freeModeRadio.Text = "FREE - I  want to save any photos to my pc's hard drive"
         '
-        'ah
+        'uploadModeRadio
         '
-        Me.ah.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.ah.Checked = True
-        Me.ah.Location = New System.Drawing.Point(12, 26)
-        Me.ah.Name = "ah"
-        Me.ah.Size = New System.Drawing.Size(338, 16)
-        Me.ah.TabIndex = 67
-        Me.ah.TabStop = True
-        Me.ah.Text = "I want to save and upload any photos to the server"
+        Me.uploadModeRadio.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.uploadModeRadio.Checked = True
+        Me.uploadModeRadio.Location = New System.Drawing.Point(12, 26)
+        Me.uploadModeRadio.Name = "uploadModeRadio"
+        Me.uploadModeRadio.Size = New System.Drawing.Size(338, 16)
+        Me.uploadModeRadio.TabIndex = 67
+        Me.uploadModeRadio.TabStop = True
+        Me.uploadModeRadio.Text = "I want to save and upload any photos to the server"
         '
         'PictureBox5
         '
@@ -257,40 +257,40 @@ Partial Class Form3
         Me.PictureBox5.TabIndex = 65
         Me.PictureBox5.TabStop = False
         '
-        'aj
+        'closeButton
         '
-        Me.aj.BackColor = System.Drawing.Color.Red
-        Me.aj.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.aj.ForeColor = System.Drawing.Color.White
-        Me.aj.Location = New System.Drawing.Point(40, 256)
-        Me.aj.Name = "aj"
-        Me.aj.Size = New System.Drawing.Size(154, 26)
-        Me.aj.TabIndex = 64
-        Me.aj.Text = "CLOSE"
+        Me.closeButton.BackColor = System.Drawing.Color.Red
+        Me.closeButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.closeButton.ForeColor = System.Drawing.Color.White
+        Me.closeButton.Location = New System.Drawing.Point(40, 256)
+        Me.closeButton.Name = "closeButton"
+        Me.closeButton.Size = New System.Drawing.Size(154, 26)
+        Me.closeButton.TabIndex = 64
+        Me.closeButton.Text = "CLOSE"
         '
-        'ak
+        'modeNextButton
         '
-        Me.ak.BackColor = System.Drawing.Color.Red
-        Me.ak.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ak.ForeColor = System.Drawing.Color.White
-        Me.ak.Location = New System.Drawing.Point(206, 256)
-        Me.ak.Name = "ak"
-        Me.ak.Size = New System.Drawing.Size(154, 26)
-        Me.ak.TabIndex = 63
-        Me.ak.Text = "  NEXT  >>>"
-        Me.ak.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.modeNextButton.BackColor = System.Drawing.Color.Red
+        Me.modeNextButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.modeNextButton.ForeColor = System.Drawing.Color.White
+        Me.modeNextButton.Location = New System.Drawing.Point(206, 256)
+        Me.modeNextButton.Name = "modeNextButton"
+        Me.modeNextButton.Size = New System.Drawing.Size(154, 26)
+        Me.modeNextButton.TabIndex = 63
+        Me.modeNextButton.Text = "  NEXT  >>>"
+        Me.modeNextButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TabPage0
         '
         Me.TabPage0.BackColor = System.Drawing.Color.White
-        Me.TabPage0.Controls.Add(Me.al)
+        Me.TabPage0.Controls.Add(Me.createAccountButton)
         Me.TabPage0.Controls.Add(Me.PictureBox2)
-        Me.TabPage0.Controls.Add(Me.ao)
-        Me.TabPage0.Controls.Add(Me.ap)
+        Me.TabPage0.Controls.Add(Me.loginBackButton)
+        Me.TabPage0.Controls.Add(Me.loginNextButton)
         Me.TabPage0.Controls.Add(Me.Label14)
-        Me.TabPage0.Controls.Add(Me.am)
+        Me.TabPage0.Controls.Add(Me.usernameBox)
         Me.TabPage0.Controls.Add(Me.Label3)
-        Me.TabPage0.Controls.Add(Me.an)
+        Me.TabPage0.Controls.Add(Me.passwordBox)
         Me.TabPage0.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TabPage0.Location = New System.Drawing.Point(4, 34)
         Me.TabPage0.Name = "TabPage0"
@@ -298,17 +298,17 @@ Partial Class Form3
         Me.TabPage0.TabIndex = 1
         Me.TabPage0.Text = "Login"
         '
-        'al
+        'createAccountButton
         '
-        Me.al.BackColor = System.Drawing.Color.Red
-        Me.al.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.al.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.al.ForeColor = System.Drawing.Color.White
-        Me.al.Location = New System.Drawing.Point(44, 114)
-        Me.al.Name = "al"
-        Me.al.Size = New System.Drawing.Size(300, 24)
-        Me.al.TabIndex = 67
-        Me.al.Text = "Go To Internet and create myself an account."
+        Me.createAccountButton.BackColor = System.Drawing.Color.Red
+        Me.createAccountButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.createAccountButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.createAccountButton.ForeColor = System.Drawing.Color.White
+        Me.createAccountButton.Location = New System.Drawing.Point(44, 114)
+        Me.createAccountButton.Name = "createAccountButton"
+        Me.createAccountButton.Size = New System.Drawing.Size(300, 24)
+        Me.createAccountButton.TabIndex = 67
+        Me.createAccountButton.Text = "Go To Internet and create myself an account."
         '
         'PictureBox2
         '
@@ -320,29 +320,29 @@ Partial Class Form3
         Me.PictureBox2.TabIndex = 66
         Me.PictureBox2.TabStop = False
         '
-        'ao
+        'loginBackButton
         '
-        Me.ao.BackColor = System.Drawing.Color.Red
-        Me.ao.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ao.ForeColor = System.Drawing.Color.White
-        Me.ao.Location = New System.Drawing.Point(40, 256)
-        Me.ao.Name = "ao"
-        Me.ao.Size = New System.Drawing.Size(154, 26)
-        Me.ao.TabIndex = 62
-        Me.ao.Text = "<<<  BACK"
-        Me.ao.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.loginBackButton.BackColor = System.Drawing.Color.Red
+        Me.loginBackButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.loginBackButton.ForeColor = System.Drawing.Color.White
+        Me.loginBackButton.Location = New System.Drawing.Point(40, 256)
+        Me.loginBackButton.Name = "loginBackButton"
+        Me.loginBackButton.Size = New System.Drawing.Size(154, 26)
+        Me.loginBackButton.TabIndex = 62
+        Me.loginBackButton.Text = "<<<  BACK"
+        Me.loginBackButton.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'ap
+        'loginNextButton
         '
-        Me.ap.BackColor = System.Drawing.Color.Red
-        Me.ap.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ap.ForeColor = System.Drawing.Color.White
-        Me.ap.Location = New System.Drawing.Point(206, 256)
-        Me.ap.Name = "ap"
-        Me.ap.Size = New System.Drawing.Size(154, 26)
-        Me.ap.TabIndex = 57
-        Me.ap.Text = "  NEXT  >>>"
-        Me.ap.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.loginNextButton.BackColor = System.Drawing.Color.Red
+        Me.loginNextButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.loginNextButton.ForeColor = System.Drawing.Color.White
+        Me.loginNextButton.Location = New System.Drawing.Point(206, 256)
+        Me.loginNextButton.Name = "loginNextButton"
+        Me.loginNextButton.Size = New System.Drawing.Size(154, 26)
+        Me.loginNextButton.TabIndex = 57
+        Me.loginNextButton.Text = "  NEXT  >>>"
+        Me.loginNextButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label14
         '
@@ -358,21 +358,21 @@ Partial Class Form3
         Me.Label14.Text = "User:"
         Me.Label14.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'am
+        'usernameBox
         '
-        Me.am.AcceptsReturn = True
-        Me.am.AutoSize = False
-        Me.am.BackColor = System.Drawing.SystemColors.Window
-        Me.am.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.am.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.am.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.am.Location = New System.Drawing.Point(146, 176)
-        Me.am.MaxLength = 25
-        Me.am.Name = "am"
-        Me.am.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.am.Size = New System.Drawing.Size(167, 20)
-        Me.am.TabIndex = 3
-        Me.am.Text = ""
+        Me.usernameBox.AcceptsReturn = True
+        Me.usernameBox.AutoSize = False
+        Me.usernameBox.BackColor = System.Drawing.SystemColors.Window
+        Me.usernameBox.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.usernameBox.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.usernameBox.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.usernameBox.Location = New System.Drawing.Point(146, 176)
+        Me.usernameBox.MaxLength = 25
+        Me.usernameBox.Name = "usernameBox"
+        Me.usernameBox.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.usernameBox.Size = New System.Drawing.Size(167, 20)
+        Me.usernameBox.TabIndex = 3
+        Me.usernameBox.Text = ""
         '
         'Label3
         '
@@ -388,33 +388,33 @@ Partial Class Form3
         Me.Label3.Text = "Password:"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'an
+        'passwordBox
         '
-        Me.an.AcceptsReturn = True
-        Me.an.AutoSize = False
-        Me.an.BackColor = System.Drawing.SystemColors.Window
-        Me.an.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.an.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.an.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.an.Location = New System.Drawing.Point(146, 202)
-        Me.an.MaxLength = 25
-        Me.an.Name = "an"
-        Me.an.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
-        Me.an.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.an.Size = New System.Drawing.Size(167, 20)
-        Me.an.TabIndex = 4
-        Me.an.Text = ""
+        Me.passwordBox.AcceptsReturn = True
+        Me.passwordBox.AutoSize = False
+        Me.passwordBox.BackColor = System.Drawing.SystemColors.Window
+        Me.passwordBox.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.passwordBox.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.passwordBox.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.passwordBox.Location = New System.Drawing.Point(146, 202)
+        Me.passwordBox.MaxLength = 25
+        Me.passwordBox.Name = "passwordBox"
+        Me.passwordBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.passwordBox.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.passwordBox.Size = New System.Drawing.Size(167, 20)
+        Me.passwordBox.TabIndex = 4
+        Me.passwordBox.Text = ""
         '
         'TabPage1
         '
         Me.TabPage1.BackColor = System.Drawing.Color.White
         Me.TabPage1.Controls.Add(Me.PictureBox1)
-        Me.TabPage1.Controls.Add(Me.aq)
+        Me.TabPage1.Controls.Add(Me.viewPhotosButton)
         Me.TabPage1.Controls.Add(Me.Label11)
-        Me.TabPage1.Controls.Add(Me.av)
-        Me.TabPage1.Controls.Add(Me.aw)
-        Me.TabPage1.Controls.Add(Me.au)
-        Me.TabPage1.Controls.Add(Me.ar)
+        Me.TabPage1.Controls.Add(Me.fileSettingsBackButton)
+        Me.TabPage1.Controls.Add(Me.fileSettingsNextButton)
+        Me.TabPage1.Controls.Add(Me.changeFolderButton)
+        Me.TabPage1.Controls.Add(Me.saveFolderBox)
         Me.TabPage1.Controls.Add(Me.Label8)
         Me.TabPage1.Location = New System.Drawing.Point(4, 34)
         Me.TabPage1.Name = "TabPage1"
@@ -432,15 +432,15 @@ Partial Class Form3
         Me.PictureBox1.TabIndex = 67
         Me.PictureBox1.TabStop = False
         '
-        'aq
+        'viewPhotosButton
         '
-        Me.aq.BackColor = System.Drawing.Color.Red
-        Me.aq.ForeColor = System.Drawing.Color.White
-        Me.aq.Location = New System.Drawing.Point(134, 110)
-        Me.aq.Name = "aq"
-        Me.aq.Size = New System.Drawing.Size(134, 20)
-        Me.aq.TabIndex = 65
-        Me.aq.Text = "View Saved Photos"
+        Me.viewPhotosButton.BackColor = System.Drawing.Color.Red
+        Me.viewPhotosButton.ForeColor = System.Drawing.Color.White
+        Me.viewPhotosButton.Location = New System.Drawing.Point(134, 110)
+        Me.viewPhotosButton.Name = "viewPhotosButton"
+        Me.viewPhotosButton.Size = New System.Drawing.Size(134, 20)
+        Me.viewPhotosButton.TabIndex = 65
+        Me.viewPhotosButton.Text = "View Saved Photos"
         '
         'Label11
         '
@@ -451,59 +451,59 @@ Partial Class Form3
         Me.Label11.TabIndex = 64
         Me.Label11.Text = "On your machine choose the folder where you would like to save any photos."
         '
-        'av
+        'fileSettingsBackButton
         '
-        Me.av.BackColor = System.Drawing.Color.Red
-        Me.av.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.av.ForeColor = System.Drawing.Color.White
-        Me.av.Location = New System.Drawing.Point(40, 256)
-        Me.av.Name = "av"
-        Me.av.Size = New System.Drawing.Size(154, 26)
-        Me.av.TabIndex = 59
-        Me.av.Text = "<<<  BACK"
-        Me.av.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.fileSettingsBackButton.BackColor = System.Drawing.Color.Red
+        Me.fileSettingsBackButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.fileSettingsBackButton.ForeColor = System.Drawing.Color.White
+        Me.fileSettingsBackButton.Location = New System.Drawing.Point(40, 256)
+        Me.fileSettingsBackButton.Name = "fileSettingsBackButton"
+        Me.fileSettingsBackButton.Size = New System.Drawing.Size(154, 26)
+        Me.fileSettingsBackButton.TabIndex = 59
+        Me.fileSettingsBackButton.Text = "<<<  BACK"
+        Me.fileSettingsBackButton.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'aw
+        'fileSettingsNextButton
         '
-        Me.aw.BackColor = System.Drawing.Color.Red
-        Me.aw.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.aw.ForeColor = System.Drawing.Color.White
-        Me.aw.Location = New System.Drawing.Point(206, 256)
-        Me.aw.Name = "aw"
-        Me.aw.Size = New System.Drawing.Size(154, 26)
-        Me.aw.TabIndex = 58
-        Me.aw.Text = "  NEXT  >>>"
-        Me.aw.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.fileSettingsNextButton.BackColor = System.Drawing.Color.Red
+        Me.fileSettingsNextButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.fileSettingsNextButton.ForeColor = System.Drawing.Color.White
+        Me.fileSettingsNextButton.Location = New System.Drawing.Point(206, 256)
+        Me.fileSettingsNextButton.Name = "fileSettingsNextButton"
+        Me.fileSettingsNextButton.Size = New System.Drawing.Size(154, 26)
+        Me.fileSettingsNextButton.TabIndex = 58
+        Me.fileSettingsNextButton.Text = "  NEXT  >>>"
+        Me.fileSettingsNextButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'au
+        'changeFolderButton
         '
-        Me.au.BackColor = System.Drawing.Color.Red
-        Me.au.Cursor = System.Windows.Forms.Cursors.Default
-        Me.au.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.au.ForeColor = System.Drawing.Color.White
-        Me.au.Location = New System.Drawing.Point(282, 206)
-        Me.au.Name = "au"
-        Me.au.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.au.Size = New System.Drawing.Size(25, 20)
-        Me.au.TabIndex = 49
-        Me.au.Text = "..."
-        Me.au.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.changeFolderButton.BackColor = System.Drawing.Color.Red
+        Me.changeFolderButton.Cursor = System.Windows.Forms.Cursors.Default
+        Me.changeFolderButton.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.changeFolderButton.ForeColor = System.Drawing.Color.White
+        Me.changeFolderButton.Location = New System.Drawing.Point(282, 206)
+        Me.changeFolderButton.Name = "changeFolderButton"
+        Me.changeFolderButton.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.changeFolderButton.Size = New System.Drawing.Size(25, 20)
+        Me.changeFolderButton.TabIndex = 49
+        Me.changeFolderButton.Text = "..."
+        Me.changeFolderButton.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
-        'ar
+        'saveFolderBox
         '
-        Me.ar.AcceptsReturn = True
-        Me.ar.AutoSize = False
-        Me.ar.BackColor = System.Drawing.SystemColors.Window
-        Me.ar.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.ar.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ar.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.ar.Location = New System.Drawing.Point(76, 206)
-        Me.ar.MaxLength = 0
-        Me.ar.Name = "ar"
-        Me.ar.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.ar.Size = New System.Drawing.Size(201, 20)
-        Me.ar.TabIndex = 48
-        Me.ar.Text = ""
+        Me.saveFolderBox.AcceptsReturn = True
+        Me.saveFolderBox.AutoSize = False
+        Me.saveFolderBox.BackColor = System.Drawing.SystemColors.Window
+        Me.saveFolderBox.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.saveFolderBox.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.saveFolderBox.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.saveFolderBox.Location = New System.Drawing.Point(76, 206)
+        Me.saveFolderBox.MaxLength = 0
+        Me.saveFolderBox.Name = "saveFolderBox"
+        Me.saveFolderBox.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.saveFolderBox.Size = New System.Drawing.Size(201, 20)
+        Me.saveFolderBox.TabIndex = 48
+        Me.saveFolderBox.Text = ""
         '
         'Label8
         '
@@ -523,12 +523,12 @@ Partial Class Form3
         Me.TabPage2.BackColor = System.Drawing.Color.White
         Me.TabPage2.Controls.Add(Me.PictureBox3)
         Me.TabPage2.Controls.Add(Me.Label7)
-        Me.TabPage2.Controls.Add(Me.ay)
-        Me.TabPage2.Controls.Add(Me.az)
-        Me.TabPage2.Controls.Add(Me.ax)
+        Me.TabPage2.Controls.Add(Me.cameraBackButton)
+        Me.TabPage2.Controls.Add(Me.cameraNextButton)
+        Me.TabPage2.Controls.Add(Me.sensitivityBox)
         Me.TabPage2.Controls.Add(Me.Label12)
         Me.TabPage2.Controls.Add(Me.Label9)
-        Me.TabPage2.Controls.Add(Me.tb1)
+        Me.TabPage2.Controls.Add(Me.sensitivityBar)
         Me.TabPage2.Controls.Add(Me.Command6)
         Me.TabPage2.Controls.Add(Me.vidsize)
         Me.TabPage2.Controls.Add(Me.cams)
@@ -562,40 +562,40 @@ Partial Class Form3
         Me.Label7.TabIndex = 51
         Me.Label7.Text = "Motion Detection Sensitivity"
         '
-        'ay
+        'cameraBackButton
         '
-        Me.ay.BackColor = System.Drawing.Color.Red
-        Me.ay.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ay.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ay.ForeColor = System.Drawing.Color.White
-        Me.ay.Location = New System.Drawing.Point(40, 256)
-        Me.ay.Name = "ay"
-        Me.ay.Size = New System.Drawing.Size(154, 26)
-        Me.ay.TabIndex = 60
-        Me.ay.Text = "<<<  BACK"
-        Me.ay.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cameraBackButton.BackColor = System.Drawing.Color.Red
+        Me.cameraBackButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cameraBackButton.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cameraBackButton.ForeColor = System.Drawing.Color.White
+        Me.cameraBackButton.Location = New System.Drawing.Point(40, 256)
+        Me.cameraBackButton.Name = "cameraBackButton"
+        Me.cameraBackButton.Size = New System.Drawing.Size(154, 26)
+        Me.cameraBackButton.TabIndex = 60
+        Me.cameraBackButton.Text = "<<<  BACK"
+        Me.cameraBackButton.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'az
+        'cameraNextButton
         '
-        Me.az.BackColor = System.Drawing.Color.Red
-        Me.az.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.az.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.az.ForeColor = System.Drawing.Color.White
-        Me.az.Location = New System.Drawing.Point(206, 256)
-        Me.az.Name = "az"
-        Me.az.Size = New System.Drawing.Size(154, 26)
-        Me.az.TabIndex = 56
-        Me.az.Text = "  NEXT  >>>"
-        Me.az.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.cameraNextButton.BackColor = System.Drawing.Color.Red
+        Me.cameraNextButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cameraNextButton.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cameraNextButton.ForeColor = System.Drawing.Color.White
+        Me.cameraNextButton.Location = New System.Drawing.Point(206, 256)
+        Me.cameraNextButton.Name = "cameraNextButton"
+        Me.cameraNextButton.Size = New System.Drawing.Size(154, 26)
+        Me.cameraNextButton.TabIndex = 56
+        Me.cameraNextButton.Text = "  NEXT  >>>"
+        Me.cameraNextButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'ax
+        'sensitivityBox
         '
-        Me.ax.Location = New System.Drawing.Point(316, 204)
-        Me.ax.Name = "ax"
-        Me.ax.ReadOnly = True
-        Me.ax.Size = New System.Drawing.Size(32, 21)
-        Me.ax.TabIndex = 54
-        Me.ax.Text = ""
+        Me.sensitivityBox.Location = New System.Drawing.Point(316, 204)
+        Me.sensitivityBox.Name = "sensitivityBox"
+        Me.sensitivityBox.ReadOnly = True
+        Me.sensitivityBox.Size = New System.Drawing.Size(32, 21)
+        Me.sensitivityBox.TabIndex = 54
+        Me.sensitivityBox.Text = ""
         '
         'Label12
         '
@@ -615,17 +615,17 @@ Partial Class Form3
         Me.Label9.TabIndex = 52
         Me.Label9.Text = "Max"
         '
-        'tb1
+        'sensitivityBar
         '
-        Me.tb1.AutoSize = False
-        Me.tb1.Location = New System.Drawing.Point(54, 202)
-        Me.tb1.Maximum = 100
-        Me.tb1.Minimum = 1
-        Me.tb1.Name = "tb1"
-        Me.tb1.Size = New System.Drawing.Size(258, 32)
-        Me.tb1.TabIndex = 50
-        Me.tb1.TickFrequency = 2
-        Me.tb1.Value = 1
+        Me.sensitivityBar.AutoSize = False
+        Me.sensitivityBar.Location = New System.Drawing.Point(54, 202)
+        Me.sensitivityBar.Maximum = 100
+        Me.sensitivityBar.Minimum = 1
+        Me.sensitivityBar.Name = "sensitivityBar"
+        Me.sensitivityBar.Size = New System.Drawing.Size(258, 32)
+        Me.sensitivityBar.TabIndex = 50
+        Me.sensitivityBar.TickFrequency = 2
+        Me.sensitivityBar.Value = 1
         '
         'Command6
         '
@@ -698,9 +698,9 @@ Partial Class Form3
         '
         Me.TabPage5.BackColor = System.Drawing.Color.White
         Me.TabPage5.Controls.Add(Me.Label16)
-        Me.TabPage5.Controls.Add(Me.ba)
-        Me.TabPage5.Controls.Add(Me.bc)
-        Me.TabPage5.Controls.Add(Me.bb)
+        Me.TabPage5.Controls.Add(Me.phoneNumberBox)
+        Me.TabPage5.Controls.Add(Me.smsNextButton)
+        Me.TabPage5.Controls.Add(Me.smsBackButton)
         Me.TabPage5.Controls.Add(Me.Label15)
         Me.TabPage5.Controls.Add(Me.Label13)
         Me.TabPage5.Controls.Add(Me.PictureBox6)
@@ -720,45 +720,45 @@ Partial Class Form3
         Me.Label16.TabIndex = 75
         Me.Label16.Text = "This is only enabled when uploading to the server."
         '
-        'ba
+        'phoneNumberBox
         '
-        Me.ba.AcceptsReturn = True
-        Me.ba.AutoSize = False
-        Me.ba.BackColor = System.Drawing.SystemColors.Window
-        Me.ba.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.ba.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ba.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.ba.Location = New System.Drawing.Point(122, 214)
-        Me.ba.MaxLength = 18
-        Me.ba.Name = "ba"
-        Me.ba.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.ba.Size = New System.Drawing.Size(156, 20)
-        Me.ba.TabIndex = 74
-        Me.ba.Text = ""
+        Me.phoneNumberBox.AcceptsReturn = True
+        Me.phoneNumberBox.AutoSize = False
+        Me.phoneNumberBox.BackColor = System.Drawing.SystemColors.Window
+        Me.phoneNumberBox.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.phoneNumberBox.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.phoneNumberBox.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.phoneNumberBox.Location = New System.Drawing.Point(122, 214)
+        Me.phoneNumberBox.MaxLength = 18
+        Me.phoneNumberBox.Name = "phoneNumberBox"
+        Me.phoneNumberBox.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.phoneNumberBox.Size = New System.Drawing.Size(156, 20)
+        Me.phoneNumberBox.TabIndex = 74
+        Me.phoneNumberBox.Text = ""
         '
-        'bc
+        'smsNextButton
         '
-        Me.bc.BackColor = System.Drawing.Color.Red
-        Me.bc.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.bc.ForeColor = System.Drawing.Color.White
-        Me.bc.Location = New System.Drawing.Point(206, 256)
-        Me.bc.Name = "bc"
-        Me.bc.Size = New System.Drawing.Size(154, 26)
-        Me.bc.TabIndex = 73
-        Me.bc.Text = "  NEXT  >>>"
-        Me.bc.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.smsNextButton.BackColor = System.Drawing.Color.Red
+        Me.smsNextButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.smsNextButton.ForeColor = System.Drawing.Color.White
+        Me.smsNextButton.Location = New System.Drawing.Point(206, 256)
+        Me.smsNextButton.Name = "smsNextButton"
+        Me.smsNextButton.Size = New System.Drawing.Size(154, 26)
+        Me.smsNextButton.TabIndex = 73
+        Me.smsNextButton.Text = "  NEXT  >>>"
+        Me.smsNextButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'bb
+        'smsBackButton
         '
-        Me.bb.BackColor = System.Drawing.Color.Red
-        Me.bb.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.bb.ForeColor = System.Drawing.Color.White
-        Me.bb.Location = New System.Drawing.Point(40, 256)
-        Me.bb.Name = "bb"
-        Me.bb.Size = New System.Drawing.Size(154, 26)
-        Me.bb.TabIndex = 72
-        Me.bb.Text = "<<<  BACK"
-        Me.bb.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.smsBackButton.BackColor = System.Drawing.Color.Red
+        Me.smsBackButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.smsBackButton.ForeColor = System.Drawing.Color.White
+        Me.smsBackButton.Location = New System.Drawing.Point(40, 256)
+        Me.smsBackButton.Name = "smsBackButton"
+        Me.smsBackButton.Size = New System.Drawing.Size(154, 26)
+        Me.smsBackButton.TabIndex = 72
+        Me.smsBackButton.Text = "<<<  BACK"
+        Me.smsBackButton.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label15
         '
@@ -794,12 +794,12 @@ Partial Class Form3
         '
         Me.TabPage3.BackColor = System.Drawing.Color.White
         Me.TabPage3.Controls.Add(Me.PictureBox4)
-        Me.TabPage3.Controls.Add(Me.bg)
+        Me.TabPage3.Controls.Add(Me.loginStatusLabel)
         Me.TabPage3.Controls.Add(Me.Label6)
-        Me.TabPage3.Controls.Add(Me.be)
+        Me.TabPage3.Controls.Add(Me.monitorBackButton)
         Me.TabPage3.Controls.Add(Me.Label10)
-        Me.TabPage3.Controls.Add(Me.bd)
-        Me.TabPage3.Controls.Add(Me.bf)
+        Me.TabPage3.Controls.Add(Me.photoIntervalBox)
+        Me.TabPage3.Controls.Add(Me.monitorButton)
         Me.TabPage3.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TabPage3.Location = New System.Drawing.Point(4, 34)
         Me.TabPage3.Name = "TabPage3"
@@ -817,16 +817,16 @@ Partial Class Form3
         Me.PictureBox4.TabIndex = 67
         Me.PictureBox4.TabStop = False
         '
-        'bg
+        'loginStatusLabel
         '
-        Me.bg.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.bg.ForeColor = System.Drawing.Color.Red
-        Me.bg.Location = New System.Drawing.Point(192, 240)
-        Me.bg.Name = "bg"
-        Me.bg.Size = New System.Drawing.Size(192, 16)
-        Me.bg.TabIndex = 64
-        Me.bg.Text = "You are currently not logged in."
-        Me.bg.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.loginStatusLabel.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.loginStatusLabel.ForeColor = System.Drawing.Color.Red
+        Me.loginStatusLabel.Location = New System.Drawing.Point(192, 240)
+        Me.loginStatusLabel.Name = "loginStatusLabel"
+        Me.loginStatusLabel.Size = New System.Drawing.Size(192, 16)
+        Me.loginStatusLabel.TabIndex = 64
+        Me.loginStatusLabel.Text = "You are currently not logged in."
+        Me.loginStatusLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label6
         '
@@ -838,18 +838,18 @@ Partial Class Form3
         "ty will take a photo at certain intervals. Choose from the box below how frequen" & _
         "tly you would like these photos to be taken."
         '
-        'be
+        'monitorBackButton
         '
-        Me.be.BackColor = System.Drawing.Color.Red
-        Me.be.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.be.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.be.ForeColor = System.Drawing.Color.White
-        Me.be.Location = New System.Drawing.Point(40, 256)
-        Me.be.Name = "be"
-        Me.be.Size = New System.Drawing.Size(154, 26)
-        Me.be.TabIndex = 61
-        Me.be.Text = "<<<  BACK"
-        Me.be.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.monitorBackButton.BackColor = System.Drawing.Color.Red
+        Me.monitorBackButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.monitorBackButton.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.monitorBackButton.ForeColor = System.Drawing.Color.White
+        Me.monitorBackButton.Location = New System.Drawing.Point(40, 256)
+        Me.monitorBackButton.Name = "monitorBackButton"
+        Me.monitorBackButton.Size = New System.Drawing.Size(154, 26)
+        Me.monitorBackButton.TabIndex = 61
+        Me.monitorBackButton.Text = "<<<  BACK"
+        Me.monitorBackButton.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label10
         '
@@ -865,52 +865,52 @@ Partial Class Form3
         Me.Label10.Text = "Take photo every:"
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'bd
+        'photoIntervalBox
         '
-        Me.bd.BackColor = System.Drawing.SystemColors.Window
-        Me.bd.Cursor = System.Windows.Forms.Cursors.Default
-        Me.bd.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.bd.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.bd.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.bd.Items.AddRange(New Object() {"1 hour", "6 hours", "12 hours", "24 hours", "48 hours"})
-        Me.bd.Location = New System.Drawing.Point(206, 184)
-        Me.bd.Name = "bd"
-        Me.bd.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.bd.Size = New System.Drawing.Size(120, 21)
-        Me.bd.TabIndex = 52
+        Me.photoIntervalBox.BackColor = System.Drawing.SystemColors.Window
+        Me.photoIntervalBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.photoIntervalBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.photoIntervalBox.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.photoIntervalBox.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.photoIntervalBox.Items.AddRange(New Object() {"1 hour", "6 hours", "12 hours", "24 hours", "48 hours"})
+        Me.photoIntervalBox.Location = New System.Drawing.Point(206, 184)
+        Me.photoIntervalBox.Name = "photoIntervalBox"
+        Me.photoIntervalBox.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.photoIntervalBox.Size = New System.Drawing.Size(120, 21)
+        Me.photoIntervalBox.TabIndex = 52
         '
-        'bf
+        'monitorButton
         '
-        Me.bf.BackColor = System.Drawing.Color.Chartreuse
-        Me.bf.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.bf.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.bf.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.bf.Location = New System.Drawing.Point(206, 256)
-        Me.bf.Name = "bf"
-        Me.bf.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.bf.Size = New System.Drawing.Size(154, 26)
-        Me.bf.TabIndex = 46
-        Me.bf.Text = "BEGIN MONITORING"
+        Me.monitorButton.BackColor = System.Drawing.Color.Chartreuse
+        Me.monitorButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.monitorButton.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.monitorButton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.monitorButton.Location = New System.Drawing.Point(206, 256)
+        Me.monitorButton.Name = "monitorButton"
+        Me.monitorButton.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.monitorButton.Size = New System.Drawing.Size(154, 26)
+        Me.monitorButton.TabIndex = 46
+        Me.monitorButton.Text = "BEGIN MONITORING"
         '
-        'aa
+        'uploadMotionTimer
         '
-        Me.aa.Interval = 1000
+        Me.uploadMotionTimer.Interval = 1000
         '
-        'ab
+        'pendingUploadTimer
         '
-        Me.ab.Interval = 500
+        Me.pendingUploadTimer.Interval = 500
         '
-        'ac
+        'inactivityTimer
         '
-        Me.ac.Interval = 600000
+        Me.inactivityTimer.Interval = 600000
         '
-        'ad
+        'regularPhotoTimer
         '
-        Me.ad.Interval = 43200000
+        Me.regularPhotoTimer.Interval = 43200000
         '
-        'ae
+        'nonUploadMotionTimer
         '
-        Me.ae.Interval = 500
+        Me.nonUploadMotionTimer.Interval = 500
         '
         'Form3
         '
@@ -931,7 +931,7 @@ Partial Class Form3
         Me.TabPage0.ResumeLayout(False)
         Me.TabPage1.ResumeLayout(False)
         Me.TabPage2.ResumeLayout(False)
-        CType(Me.tb1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sensitivityBar, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabPage5.ResumeLayout(False)
         Me.TabPage3.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -53,13 +53,13 @@ Public Class Form3
 
     End Sub
 
-    Private Sub aa_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles aa.Tick
+    Private Sub uploadMotionTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles uploadMotionTimer.Tick
         Dim motion As Integer
         motion = MyForms.vcxForm2.vcx.DetectMotion()
-        If motion > 100 - tb1.Value Then
-            If ah.Checked = True Then
+        If motion > 100 - sensitivityBar.Value Then
+            If uploadModeRadio.Checked = True Then
                 If textSent = False Then
-                    btext()
+                    SendTextAlert()
                     textSent = True
                 End If
             End If
@@ -88,7 +88,7 @@ Public Class Form3
 L0:
         If attempts < 4 Then
             attempts = attempts + 1
-            bob()
+            StopMonitoring()
             Status("Attempting to reconnect")
             Resume
         Else
@@ -98,23 +98,23 @@ L0:
     End Sub
 
     Private Sub TakePendingPhoto()
-        Dim photoName As String = am.Text & Now.ToString("ddMMMyyyyHHmmss", Globalization.CultureInfo.InvariantCulture) & ".jpg"
-        MyForms.vcxForm2.vcx.SaveFrameJPG(ar.Text & "\Pending\" & photoName, 95)
+        Dim photoName As String = usernameBox.Text & Now.ToString("ddMMMyyyyHHmmss", Globalization.CultureInfo.InvariantCulture) & ".jpg"
+        MyForms.vcxForm2.vcx.SaveFrameJPG(saveFolderBox.Text & "\Pending\" & photoName, 95)
         Status("Photo taken at " & photoName)
-        Status("Photo saved as " & ar.Text & "\Pending\" & photoName)
+        Status("Photo saved as " & saveFolderBox.Text & "\Pending\" & photoName)
     End Sub
 
     Private Sub TakeNonUploadPhoto()
-        photoName = am.Text & Format(Now, "ddMMMyyyyHHmmssff") & ".jpg"
-        MyForms.vcxForm2.vcx.SaveFrameJPG(ar.Text & "\NonUpload\" & photoName, 95)
+        photoName = usernameBox.Text & Format(Now, "ddMMMyyyyHHmmssff") & ".jpg"
+        MyForms.vcxForm2.vcx.SaveFrameJPG(saveFolderBox.Text & "\NonUpload\" & photoName, 95)
         Status("Photo taken at " & photoName)
-        Status("Photo saved as " & ar.Text & "\NonUpload\" & photoName)
+        Status("Photo saved as " & saveFolderBox.Text & "\NonUpload\" & photoName)
         Status("Idle..")
     End Sub
 
     Private Function fileupload()
         checkconnectstatus()
-        If FtpPutFile(hConnection, ar.Text & "\Pending\" & photoName, photoName, dwType, 0) = False Then
+        If FtpPutFile(hConnection, saveFolderBox.Text & "\Pending\" & photoName, photoName, dwType, 0) = False Then
             If Marshal.GetLastWin32Error() = 12031 Then
                 Status("Internet connection reset at:" & Format(Now, "ddMMyy HH:mm"))
                 Status("Attempting Re-connection")
@@ -125,19 +125,18 @@ L0:
             checkconnectstatus()
             fileupload = False
         Else
-            Status(ar.Text & "\Sent\" & photoName & " uploaded at " & Format(Now, "HH:mm:ss"))
+            Status(saveFolderBox.Text & "\Sent\" & photoName & " uploaded at " & Format(Now, "HH:mm:ss"))
             fileupload = True
         End If
     End Function
 
     Private Function fileupdate()
         checkconnectstatus()
-        Dim filelen As Long = FileLength(ar.Text & "\Pending\" & photoName)
+        Dim filelen As Long = FileLength(saveFolderBox.Text & "\Pending\" & photoName)
 
-        Dim tt As String
-        Dim srv1 As New System.Net.WebClient
-        tt = "http://www.ralbebex.example/chkputfilenameSQL.php?fusername=" & Uri.EscapeDataString(Me.am.Text) & "&fpassword=" & Uri.EscapeDataString(Me.an.Text) & "&namestamp=" & Uri.EscapeDataString(Me.photoName) & "&filesize=" & filelen
-        Dim req1 As WebRequest = WebRequest.Create(tt)   'Creates a WebRequest
+        Dim url As String
+        url = "http://www.ralbebex.example/chkputfilenameSQL.php?fusername=" & Uri.EscapeDataString(Me.usernameBox.Text) & "&fpassword=" & Uri.EscapeDataString(Me.passwordBox.Text) & "&namestamp=" & Uri.EscapeDataString(Me.photoName) & "&filesize=" & filelen
+        Dim req1 As WebRequest = WebRequest.Create(url)   'Creates a WebRequest
         Dim res1 As WebResponse 'Creates a WebResponse
         Dim stream1 As Stream 'Creates a stream to get the respone
         Try
@@ -159,32 +158,32 @@ L0:
         End Try
         Dim rd As New StreamReader(stream1)
 
-        Dim outm2 As String = rd.ReadLine
-        If outm2 = "1" Then
+        Dim nameAdded As String = rd.ReadLine
+        If nameAdded = "1" Then
             Status("Photoname added to online db.")
-        ElseIf outm2 = "0" Then
+        ElseIf nameAdded = "0" Then
             Status("Photoname NOT added to db")
         End If
 
-        Dim outm As String = rd.ReadLine
-        If outm = "1" Then
-        ElseIf outm = "0" Then
+        Dim spaceAdjusted As String = rd.ReadLine
+        If spaceAdjusted = "1" Then
+        ElseIf spaceAdjusted = "0" Then
             Status("Problem adjusting space allocation. Email sent to Garvalix.")
         End If
 
-        Dim out2 As Integer = rd.ReadLine
-        Dim out As Integer = rd.ReadLine
-        Dim outr As Integer = rd.ReadLine
+        Dim allowance As Integer = rd.ReadLine
+        Dim used As Integer = rd.ReadLine
+        Dim accountStatus As Integer = rd.ReadLine
         rd.Close()
 
-        Select Case outr
+        Select Case accountStatus
 
             Case "0"
 
                 Status("Account has not been activated or has expired. Contact support@ralbebex.example")
                 rd.Close()
                 stream1.Close()
-                bob()
+                StopMonitoring()
                 Status("Closing Connections....")
                 Status("Disconnected")
                 MsgBox("Your account has expired." + vbNewLine & "Please visit the website to reactivate.")
@@ -195,7 +194,7 @@ L0:
 
         End Select
 
-        If out2 = 0 Then
+        If allowance = 0 Then
             Status("Error writing space allocations.")
 
             uploadInProgress = False
@@ -203,17 +202,17 @@ L0:
             fileupdate = False
             Exit Function
         End If
-        If out > out2 Then
-            Status("Your space limit of " & (out2 / 1024 / 1024).ToString("##,###.00") & "meg has been exceeded.")
-            Status("You have currently used " & (out / 1024 / 1024).ToString("##,###.00") & "meg.")
+        If used > allowance Then
+            Status("Your space limit of " & (allowance / 1024 / 1024).ToString("##,###.00") & "meg has been exceeded.")
+            Status("You have currently used " & (used / 1024 / 1024).ToString("##,###.00") & "meg.")
             Status("Please visit our website to increase or renew your space allocation.")
             statuschange()
             spaceExceeded = True
 
             uploadInProgress = False
-            bg.Text = "Space limit exceeded."
-            bf.Text = "BEGIN MONITORING"
-            bf.Enabled = False
+            loginStatusLabel.Text = "Space limit exceeded."
+            monitorButton.Text = "BEGIN MONITORING"
+            monitorButton.Enabled = False
             stream1.Close()
             rd.Close()
             CloseConnections()
@@ -221,7 +220,7 @@ L0:
             Exit Function
         Else
             Status("Space allocation confirmed.")
-            Status("You have " & ((out2 - out) / 1024 / 1024).ToString("##,###.00") & "meg of space remaining.")
+            Status("You have " & ((allowance - used) / 1024 / 1024).ToString("##,###.00") & "meg of space remaining.")
             fileupdate = True
         End If
     End Function
@@ -239,20 +238,20 @@ L0:
         hConnection = 0
         tooltips()
 
-        tb1.Value = 90
-        ax.Text = tb1.Value
-        ax.BackColor = Color.White
+        sensitivityBar.Value = 90
+        sensitivityBox.Text = sensitivityBar.Value
+        sensitivityBox.BackColor = Color.White
         For i = 0 To MyForms.vcxForm2.vcx.GetVideoDeviceCount - 1
             cams.Items.Add(MyForms.vcxForm2.vcx.get_GetVideoDeviceName(i))
         Next
         cams.SelectedIndex = 0
         vidsize.SelectedIndex = 1
-        bd.SelectedIndex = 1
+        photoIntervalBox.SelectedIndex = 1
 
         MyForms.vcxForm2.vcx.SetTextOverlay(0, "TIME", 0, 0, "Tahoma", 15, RGB(255, 0, 0), -1)
         startupDir = Application.StartupPath
-        ar.Text = startupDir
-        ar.SelectionLength = 0
+        saveFolderBox.Text = startupDir
+        saveFolderBox.SelectionLength = 0
         TabControl1.HotTrack = True
 
         Me.Width = 425
@@ -267,29 +266,29 @@ L0:
 
     End Sub
 
-    Private Sub tb1_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb1.Scroll
-        ax.Text = tb1.Value
+    Private Sub sensitivityBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles sensitivityBar.Scroll
+        sensitivityBox.Text = sensitivityBar.Value
     End Sub
 
     Private Sub tooltips()
-        Dim t1 As New ToolTip
-        t1.AutoPopDelay = 5000
-        t1.InitialDelay = 1000
-        t1.ReshowDelay = 100
+        Dim tips As New ToolTip
+        tips.AutoPopDelay = 5000
+        tips.InitialDelay = 1000
+        tips.ReshowDelay = 100
 
-        t1.SetToolTip(tb1, "The recommended setting is 90 but depending on youir camera and the " & vbNewLine & "amount of light this may change. We recommend you experiment " & vbNewLine & "with the 'Sensitivity Tester' which can be found under the tools menu")
-        t1.SetToolTip(ar, "The directory on your machine where photos will be stored.")
-        t1.SetToolTip(ah, "To upload photos to the server you must first have an account with RalbeBex")
-        t1.SetToolTip(ai, "If you only want to have any photos saved to your local hard drive")
-        t1.SetToolTip(am, "By visiting the RalbeBex website you can obtain a login and " & vbNewLine & "password with which any photos taken can be automatically uploaded")
-        t1.SetToolTip(an, "By visiting the RalbeBex website you can obtain a login and " & vbNewLine & "password with which any photos taken can be automatically uploaded")
-        t1.SetToolTip(al, "By visiting the RalbeBex website you can obtain a login and " & vbNewLine & "password with which any photos taken can be automatically uploaded")
-        t1.SetToolTip(cams, "Your camera should be already selected here but if you have more than one camera " & vbNewLine & "installed on your machine select the camera that you wish to view from")
-        t1.SetToolTip(vidsize, "Changing the image size will change the size of the photo image " & vbNewLine & "taken by your pc and subsequently change the space used per " & vbNewLine & "photo on your computer. Experiment to find which image size " & vbNewLine & "is most suitable")
-        t1.SetToolTip(ba, "If you are uploading files to the server you may also wish to recieve " & vbNewLine & "a text message to your phone if any motion is detected. You have a " & vbNewLine & "limit per month of 10 text messages. Make sure you enter the full " & vbNewLine & "international dialling code for your mobile phone")
-        t1.SetToolTip(bd, "For your own peace of mind you may wish to have a photo taken at " & vbNewLine & "certain intervals regardless of any motion being detected")
-        t1.SetToolTip(Command6, "Camera settings")
-        t1.SetToolTip(au, "Change directory")
+        tips.SetToolTip(sensitivityBar, "The recommended setting is 90 but depending on youir camera and the " & vbNewLine & "amount of light this may change. We recommend you experiment " & vbNewLine & "with the 'Sensitivity Tester' which can be found under the tools menu")
+        tips.SetToolTip(saveFolderBox, "The directory on your machine where photos will be stored.")
+        tips.SetToolTip(uploadModeRadio, "To upload photos to the server you must first have an account with RalbeBex")
+        tips.SetToolTip(freeModeRadio, "If you only want to have any photos saved to your local hard drive")
+        tips.SetToolTip(usernameBox, "By visiting the RalbeBex website you can obtain a login and " & vbNewLine & "password with which any photos taken can be automatically uploaded")
+        tips.SetToolTip(passwordBox, "By visiting the RalbeBex website you can obtain a login and " & vbNewLine & "password with which any photos taken can be automatically uploaded")
+        tips.SetToolTip(createAccountButton, "By visiting the RalbeBex website you can obtain a login and " & vbNewLine & "password with which any photos taken can be automatically uploaded")
+        tips.SetToolTip(cams, "Your camera should be already selected here but if you have more than one camera " & vbNewLine & "installed on your machine select the camera that you wish to view from")
+        tips.SetToolTip(vidsize, "Changing the image size will change the size of the photo image " & vbNewLine & "taken by your pc and subsequently change the space used per " & vbNewLine & "photo on your computer. Experiment to find which image size " & vbNewLine & "is most suitable")
+        tips.SetToolTip(phoneNumberBox, "If you are uploading files to the server you may also wish to recieve " & vbNewLine & "a text message to your phone if any motion is detected. You have a " & vbNewLine & "limit per month of 10 text messages. Make sure you enter the full " & vbNewLine & "international dialling code for your mobile phone")
+        tips.SetToolTip(photoIntervalBox, "For your own peace of mind you may wish to have a photo taken at " & vbNewLine & "certain intervals regardless of any motion being detected")
+        tips.SetToolTip(Command6, "Camera settings")
+        tips.SetToolTip(changeFolderButton, "Change directory")
     End Sub
 
     Private Sub CloseConnections()
@@ -307,25 +306,25 @@ L0:
                 End
             End If
         Loop
-        bf.Text = "BEGIN MONITORING"
+        monitorButton.Text = "BEGIN MONITORING"
         System.Windows.Forms.Cursor.Current = Cursors.Default
-        aa.Enabled = False
-        ab.Enabled = False
-        ac.Enabled = False
-        ad.Enabled = False
+        uploadMotionTimer.Enabled = False
+        pendingUploadTimer.Enabled = False
+        inactivityTimer.Enabled = False
+        regularPhotoTimer.Enabled = False
         If hConnection <> 0 Then InternetCloseHandle(hConnection)
         hConnection = 0
         System.GC.Collect()
         Status("Disconnected")
     End Sub
 
-    Private Sub bob()
-        bf.Text = "BEGIN MONITORING"
+    Private Sub StopMonitoring()
+        monitorButton.Text = "BEGIN MONITORING"
         System.Windows.Forms.Cursor.Current = Cursors.Default
-        aa.Enabled = False
-        ab.Enabled = False
-        ac.Enabled = False
-        ad.Enabled = False
+        uploadMotionTimer.Enabled = False
+        pendingUploadTimer.Enabled = False
+        inactivityTimer.Enabled = False
+        regularPhotoTimer.Enabled = False
         If hConnection <> 0 Then InternetCloseHandle(hConnection)
         hConnection = 0
         System.GC.Collect()
@@ -340,26 +339,26 @@ L0:
     End Sub
 
     Private Function checklogin()
-        bg.Text = "Login Pending. Please wait."
-        If am.Text = "" Or an.Text = "" Then
+        loginStatusLabel.Text = "Login Pending. Please wait."
+        If usernameBox.Text = "" Or passwordBox.Text = "" Then
             MsgBox("Invalid Username entered.")
             TabControl1.SelectedTab = TabPage0
             checklogin = False
-        ElseIf InStr(am.Text, "<") > 0 Or InStr(am.Text, ">") > 0 Or InStr(an.Text, "<") > 0 Or InStr(an.Text, ">") > 0 Then
+        ElseIf InStr(usernameBox.Text, "<") > 0 Or InStr(usernameBox.Text, ">") > 0 Or InStr(passwordBox.Text, "<") > 0 Or InStr(passwordBox.Text, ">") > 0 Then
             MsgBox("Invalid Username entered.")
             TabControl1.SelectedTab = TabPage0
             checklogin = False
         Else
 
-            am.Enabled = False
-            an.Enabled = False
+            usernameBox.Enabled = False
+            passwordBox.Enabled = False
             If Not IsConnected() Then
                 Status("Attempting to connect to Internet...")
                 If InternetAttemptConnect(0) = 0 Then
                     Status("Connect to Internet successfull")
                 Else
-                    am.Enabled = True
-                    an.Enabled = True
+                    usernameBox.Enabled = True
+                    passwordBox.Enabled = True
                     Status("Connection failure.")
                     MsgBox("You cannot proceed unless connected to the net", vbInformation)
                     checklogin = False
@@ -367,9 +366,8 @@ L0:
                 End If
             End If
 
-            Dim srv As New System.Net.WebClient
-            Dim tt As String = "http://www.ralbebex.example/chkuserSQL.php?fusername=" & Uri.EscapeDataString(Me.am.Text) & "&fpassword=" & Uri.EscapeDataString(Me.an.Text)
-            Dim req As WebRequest = WebRequest.Create(tt)   'Creates a WebRequest
+            Dim url As String = "http://www.ralbebex.example/chkuserSQL.php?fusername=" & Uri.EscapeDataString(Me.usernameBox.Text) & "&fpassword=" & Uri.EscapeDataString(Me.passwordBox.Text)
+            Dim req As WebRequest = WebRequest.Create(url)   'Creates a WebRequest
 
             Dim res As WebResponse 'Creates a WebResponse
             Dim stream As Stream 'Creates a stream to get the respone
@@ -385,10 +383,10 @@ L0:
             End Try
 
             Dim rd As New StreamReader(stream)
-            Dim out As Integer
-            Dim out2 As Integer
-            Dim outt As String = rd.ReadLine
-            Select Case outt
+            Dim used As Integer
+            Dim allowance As Integer
+            Dim accountStatus As String = rd.ReadLine
+            Select Case accountStatus
                 Case "0"
                     Status("Account has not been activated or has expired. Contact support@ralbebex.example")
                     rd.Close()
@@ -398,21 +396,21 @@ L0:
                 Case "1"
             End Select
 
-            Dim outm As String = rd.ReadLine
-            Select Case outm
+            Dim loginResult As String = rd.ReadLine
+            Select Case loginResult
                 Case "1"
                     Status("Username and password accepted.")
-                    out2 = rd.ReadLine
-                    out = rd.ReadLine
-                    If out > out2 Then
-                        Status("Your space limit of " & (out2 / 1024 / 1024).ToString("##,###.00") & "meg has been exceeded.")
-                        Status("You have currently used " & (out / 1024 / 1024).ToString("##,###.00") & "meg.")
+                    allowance = rd.ReadLine
+                    used = rd.ReadLine
+                    If used > allowance Then
+                        Status("Your space limit of " & (allowance / 1024 / 1024).ToString("##,###.00") & "meg has been exceeded.")
+                        Status("You have currently used " & (used / 1024 / 1024).ToString("##,###.00") & "meg.")
                         Status("Please visit our website to increase or renew your space allocation.")
-                        bg.Text = "Space limit exceeded"
-                        am.Enabled = True
-                        an.Enabled = True
-                        ap.Text = "  NEXT  >>>"
-                        ap.Enabled = True
+                        loginStatusLabel.Text = "Space limit exceeded"
+                        usernameBox.Enabled = True
+                        passwordBox.Enabled = True
+                        loginNextButton.Text = "  NEXT  >>>"
+                        loginNextButton.Enabled = True
                         CloseConnections()
                         rd.Close()
                         stream.Close()
@@ -420,9 +418,9 @@ L0:
                         Exit Function
                     Else
                         Status("Space allocation confirmed.")
-                        Status("You have " & ((out2 - out) / 1024 / 1024).ToString("##,###.00") & "meg of space remaining.")
-                        bg.Text = "You are now logged in"
-                        bf.Enabled = True
+                        Status("You have " & ((allowance - used) / 1024 / 1024).ToString("##,###.00") & "meg of space remaining.")
+                        loginStatusLabel.Text = "You are now logged in"
+                        monitorButton.Enabled = True
 
                         rd.Close()
                         stream.Close()
@@ -431,9 +429,9 @@ L0:
                 Case "2"
                     TabControl1.SelectedTab = TabPage0
                     MsgBox("Password invalid. Please try again.", vbExclamation, "Logon Failure")
-                    bg.Text = "You are not currently logged in"
-                    am.Enabled = True
-                    an.Enabled = True
+                    loginStatusLabel.Text = "You are not currently logged in"
+                    usernameBox.Enabled = True
+                    passwordBox.Enabled = True
                     Status("Invalid password.")
                     rd.Close()
                     stream.Close()
@@ -441,10 +439,10 @@ L0:
                 Case "3"
                     TabControl1.SelectedTab = TabPage0
                     MsgBox("Login name invalid. Please try again.", vbExclamation, "Logon Failure")
-                    bg.Text = "You are not currently logged in"
+                    loginStatusLabel.Text = "You are not currently logged in"
 
-                    am.Enabled = True
-                    an.Enabled = True
+                    usernameBox.Enabled = True
+                    passwordBox.Enabled = True
                     Status("Invalid login name.")
                     rd.Close()
                     stream.Close()
@@ -472,7 +470,7 @@ L0:
     End Sub
 
     Private Sub Log(ByVal logMessage As String, ByVal w As TextWriter)
-        If Not System.IO.File.Exists(ar.Text & "log.txt") Then w = System.IO.File.CreateText(ar.Text & "log.txt")
+        If Not System.IO.File.Exists(saveFolderBox.Text & "log.txt") Then w = System.IO.File.CreateText(saveFolderBox.Text & "log.txt")
         w.WriteLine("{0}", logMessage)
         w.Flush()
         w.Close()
@@ -513,8 +511,8 @@ L0:
         uploadInProgress = False
     End Sub
 
-    Private Sub bf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bf.Click
-        If Directory.Exists(ar.Text) = False Then
+    Private Sub monitorButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles monitorButton.Click
+        If Directory.Exists(saveFolderBox.Text) = False Then
             Status("Invalid Photo Save Location")
             MsgBox("The value entered as Save Location for photos does not exist. Please change it.", MsgBoxStyle.Information, "RalbeBex")
             TabControl1.SelectedTab = TabPage1
@@ -522,33 +520,33 @@ L0:
         End If
 
         If uploadMode = False Then
-            If ae.Enabled = False Then
-                If Directory.Exists(ar.Text & "\NonUpload\") = False Then
-                    Directory.CreateDirectory(ar.Text & "\NonUpload\")
+            If nonUploadMotionTimer.Enabled = False Then
+                If Directory.Exists(saveFolderBox.Text & "\NonUpload\") = False Then
+                    Directory.CreateDirectory(saveFolderBox.Text & "\NonUpload\")
                 End If
 
                 Dim waitForm As New Form6
                 waitForm.ShowDialog()
 
-                ae.Enabled = True
-                bt()
-                ad.Enabled = True
+                nonUploadMotionTimer.Enabled = True
+                SetPhotoInterval()
+                regularPhotoTimer.Enabled = True
 
-                bf.Text = "STOP"
+                monitorButton.Text = "STOP"
                 disablesomebuttons()
                 Status("Beginning.")
                 Status("Awaiting motion detection..")
             Else
-                ae.Enabled = False
-                ad.Enabled = False
+                nonUploadMotionTimer.Enabled = False
+                regularPhotoTimer.Enabled = False
                 Status("Stopping non-upload monitoring.")
                 Status("Stopped.")
-                bf.Text = "BEGIN MONITORING"
+                monitorButton.Text = "BEGIN MONITORING"
                 enabledsomebuttons()
-                bq()
+                ShowFolderSizes()
             End If
         Else
-            If aa.Enabled = False Then
+            If uploadMotionTimer.Enabled = False Then
                 Status("Checking username and password")
                 System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
                 If Not checklogin() Then
@@ -560,93 +558,93 @@ L0:
                 Dim waitForm As New Form6
                 waitForm.ShowDialog()
 
-                aa.Enabled = True
-                bt()
-                ab.Enabled = True
-                ac.Enabled = True
-                ad.Enabled = True
+                uploadMotionTimer.Enabled = True
+                SetPhotoInterval()
+                pendingUploadTimer.Enabled = True
+                inactivityTimer.Enabled = True
+                regularPhotoTimer.Enabled = True
 
-                bf.Text = "DISCONNECT"
+                monitorButton.Text = "DISCONNECT"
                 disablesomebuttons()
                 Status("Beginning.")
                 Status("Awaiting motion detection..")
 
-                If Directory.Exists(ar.Text & "\Pending\") = False Then
-                    Directory.CreateDirectory(ar.Text & "\Pending\")
+                If Directory.Exists(saveFolderBox.Text & "\Pending\") = False Then
+                    Directory.CreateDirectory(saveFolderBox.Text & "\Pending\")
                 End If
 
-                If Directory.Exists(ar.Text & "\Sent\") = False Then
-                    Directory.CreateDirectory(ar.Text & "\Sent\")
+                If Directory.Exists(saveFolderBox.Text & "\Sent\") = False Then
+                    Directory.CreateDirectory(saveFolderBox.Text & "\Sent\")
                 End If
             Else
-                aa.Enabled = False
-                ab.Enabled = False
-                ac.Enabled = False
-                ad.Enabled = False
-                bf.Enabled = False
+                uploadMotionTimer.Enabled = False
+                pendingUploadTimer.Enabled = False
+                inactivityTimer.Enabled = False
+                regularPhotoTimer.Enabled = False
+                monitorButton.Enabled = False
                 CloseConnections()
-                bf.Enabled = True
-                bf.Text = "BEGIN MONITORING"
+                monitorButton.Enabled = True
+                monitorButton.Text = "BEGIN MONITORING"
                 enabledsomebuttons()
-                an.Enabled = False
-                am.Enabled = False
-                bg.Text = "You are not currently logged in."
-                bq()
+                passwordBox.Enabled = False
+                usernameBox.Enabled = False
+                loginStatusLabel.Text = "You are not currently logged in."
+                ShowFolderSizes()
             End If
         End If
     End Sub
 
-    Private Sub ap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ap.Click
-        If am.Text = "" Or an.Text = "" Then
+    Private Sub loginNextButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles loginNextButton.Click
+        If usernameBox.Text = "" Or passwordBox.Text = "" Then
             TabControl1.SelectedTab = TabPage1
         Else
-            If InStr(am.Text, "<") > 0 Or InStr(am.Text, ">") > 0 Or InStr(an.Text, "<") > 0 Or InStr(an.Text, ">") > 0 Then
+            If InStr(usernameBox.Text, "<") > 0 Or InStr(usernameBox.Text, ">") > 0 Or InStr(passwordBox.Text, "<") > 0 Or InStr(passwordBox.Text, ">") > 0 Then
                 MsgBox("Invalid Username entered.")
-                am.Text = ""
-                an.Text = ""
+                usernameBox.Text = ""
+                passwordBox.Text = ""
             Else
                 TabControl1.SelectedTab = TabPage1
-                aw.Focus()
+                fileSettingsNextButton.Focus()
             End If
         End If
     End Sub
 
-    Private Sub aw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aw.Click
+    Private Sub fileSettingsNextButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fileSettingsNextButton.Click
         TabControl1.SelectedTab = TabPage2
-        az.Focus()
+        cameraNextButton.Focus()
     End Sub
 
-    Private Sub az_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles az.Click
+    Private Sub cameraNextButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cameraNextButton.Click
         TabControl1.SelectedTab = TabPage5
-        bc.Focus()
+        smsNextButton.Focus()
     End Sub
 
-    Private Sub av_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles av.Click
+    Private Sub fileSettingsBackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fileSettingsBackButton.Click
         TabControl1.SelectedTab = TabPage0
     End Sub
 
-    Private Sub ay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ay.Click
+    Private Sub cameraBackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cameraBackButton.Click
         TabControl1.SelectedTab = TabPage1
     End Sub
 
-    Private Sub be_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles be.Click
+    Private Sub monitorBackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles monitorBackButton.Click
         TabControl1.SelectedTab = TabPage5
-        bb.Focus()
+        smsBackButton.Focus()
     End Sub
 
-    Private Sub au_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles au.Click
-        af.SelectedPath = ar.Text
-        af.ShowDialog()
-        If af.SelectedPath <> "" Then
-            ar.Text = af.SelectedPath
+    Private Sub changeFolderButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles changeFolderButton.Click
+        saveFolderDialog.SelectedPath = saveFolderBox.Text
+        saveFolderDialog.ShowDialog()
+        If saveFolderDialog.SelectedPath <> "" Then
+            saveFolderBox.Text = saveFolderDialog.SelectedPath
         End If
     End Sub
 
-    Private Sub ao_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ao.Click
+    Private Sub loginBackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles loginBackButton.Click
         TabControl1.SelectedTab = TabPage4
     End Sub
 
-    Private Sub cc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub connectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not IsConnected() Then
             Status("Attempting to connect to Internet...")
             If InternetAttemptConnect(0) = 0 Then
@@ -660,55 +658,55 @@ L0:
         End If
     End Sub
 
-    Private Sub al_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub createAccountButton_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Process.Start("www.ralbebex.example")
     End Sub
 
-    Public Sub bt()
-        Select Case bd.Text
+    Public Sub SetPhotoInterval()
+        Select Case photoIntervalBox.Text
             Case "1 hour"
-                ad.Interval = 3600000
+                regularPhotoTimer.Interval = 3600000
             Case "6 hours"
-                ad.Interval = 21600000
+                regularPhotoTimer.Interval = 21600000
             Case "12 hours"
-                ad.Interval = 43200000
+                regularPhotoTimer.Interval = 43200000
             Case "24 hours"
-                ad.Interval = 86400000
+                regularPhotoTimer.Interval = 86400000
             Case "48 hours"
-                ad.Interval = 172800000
+                regularPhotoTimer.Interval = 172800000
             Case Else
-                ab.Interval = 43200000
+                pendingUploadTimer.Interval = 43200000
         End Select
     End Sub
 
-    Private Sub ab_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ab.Tick
+    Private Sub pendingUploadTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pendingUploadTimer.Tick
         On Error GoTo L0
-        Dim t As String
+        Dim pendingFile As String
 
-        Dim b1 As Short = 1
-        Dim fls As String() = Directory.GetFiles(ar.Text & "\Pending\")
-        For Each t In fls
+        Dim attempts As Short = 1
+        Dim pendingFiles As String() = Directory.GetFiles(saveFolderBox.Text & "\Pending\")
+        For Each pendingFile In pendingFiles
 
-            If Strings.Right(t, 4) = ".jpg" Then
-                Dim tr As System.Threading.Thread
+            If Strings.Right(pendingFile, 4) = ".jpg" Then
+                Dim uploadThread As System.Threading.Thread
                 If uploadInProgress = True Then
                     Exit Sub
                 Else
-                    photoName = am.Text & Strings.Right(t, 19)
+                    photoName = usernameBox.Text & Strings.Right(pendingFile, 19)
                 End If
-                If Path.GetFileName(t) = photoName Then
+                If Path.GetFileName(pendingFile) = photoName Then
                     Status("Pending photos exist for upload.")
-                    tr = New System.Threading.Thread(AddressOf fileuploadthread)
+                    uploadThread = New System.Threading.Thread(AddressOf fileuploadthread)
                     uploadInProgress = True
-                    tr.Start()
+                    uploadThread.Start()
                 End If
             Else
             End If
         Next
         Exit Sub
 L0:
-        If b1 < 4 Then
-            b1 = b1 + 1
+        If attempts < 4 Then
+            attempts = attempts + 1
             Status(Err.Description)
             uploadInProgress = False
             Resume Next
@@ -718,7 +716,7 @@ L0:
         End If
     End Sub
 
-    Private Sub ac_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ac.Tick
+    Private Sub inactivityTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles inactivityTimer.Tick
         On Error GoTo L0
         If connectionsClosed = False Then
             If checkingInactivity = False Then
@@ -772,21 +770,21 @@ L0:
     Private Sub statuschange()
         'Checks whether the file is awaiting upload and moves it accordingly
         On Error GoTo L0
-        If File.Exists(ar.Text & "\Sent\" & photoName) = True Then
-            File.Delete(ar.Text & "\Sent\" & photoName)
+        If File.Exists(saveFolderBox.Text & "\Sent\" & photoName) = True Then
+            File.Delete(saveFolderBox.Text & "\Sent\" & photoName)
         End If
-        If File.Exists(ar.Text & "\Pending\" & photoName) = True Then
-            File.Move(ar.Text & "\Pending\" & photoName, ar.Text & "\Sent\" & photoName)
+        If File.Exists(saveFolderBox.Text & "\Pending\" & photoName) = True Then
+            File.Move(saveFolderBox.Text & "\Pending\" & photoName, saveFolderBox.Text & "\Sent\" & photoName)
         End If
         Exit Sub
 L0:     Status("A file could not been moved from \Sent to \Pending")
         Status("These directories must exist for the application to function correctly.")
-        bob()
+        StopMonitoring()
     End Sub
 
-    Private Sub ad_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ad.Tick
+    Private Sub regularPhotoTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles regularPhotoTimer.Tick
         Status("Taking Regular Check Photo")
-        If ah.Checked Then
+        If uploadModeRadio.Checked Then
             TakePendingPhoto()
         Else
             TakeNonUploadPhoto()
@@ -794,159 +792,159 @@ L0:     Status("A file could not been moved from \Sent to \Pending")
         Status("Photo taken at " & Format(Now, "ddMMyy HH:mm"))
     End Sub
 
-    Private Sub aj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aj.Click
+    Private Sub closeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles closeButton.Click
         If hConnection <> 0 Then InternetCloseHandle(hConnection)
         hConnection = 0
         End
     End Sub
 
-    Private Sub ak_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ak.Click
-        If ah.Checked = True Then
+    Private Sub modeNextButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles modeNextButton.Click
+        If uploadModeRadio.Checked = True Then
             uploadMode = True
             Me.TabControl1.SelectedTab = Me.TabPage0
         Else
 
             Me.TabControl1.SelectedTab = Me.TabPage1
-            Me.am.Text = ""
-            Me.an.Text = ""
-            Me.am.Enabled = False
-            Me.an.Enabled = False
-            Me.bg.Text = "Non upload mode choosen"
+            Me.usernameBox.Text = ""
+            Me.passwordBox.Text = ""
+            Me.usernameBox.Enabled = False
+            Me.passwordBox.Enabled = False
+            Me.loginStatusLabel.Text = "Non upload mode choosen"
             uploadMode = False
-            bf.Enabled = True
+            monitorButton.Enabled = True
         End If
     End Sub
 
-    Private Sub ae_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ae.Tick
+    Private Sub nonUploadMotionTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nonUploadMotionTimer.Tick
         Dim motion As Integer
         motion = MyForms.vcxForm2.vcx.DetectMotion()
-        If motion > 100 - tb1.Value Then
+        If motion > 100 - sensitivityBar.Value Then
 
             TakeNonUploadPhoto()
         End If
     End Sub
 
     Private Sub enabledsomebuttons()
-        ba.Enabled = True
-        au.Enabled = True
+        phoneNumberBox.Enabled = True
+        changeFolderButton.Enabled = True
         Command6.Enabled = True
-        ah.Enabled = True
-        ai.Enabled = True
-        If ai.Checked = True Then
-            an.Enabled = False
-            am.Enabled = False
+        uploadModeRadio.Enabled = True
+        freeModeRadio.Enabled = True
+        If freeModeRadio.Checked = True Then
+            passwordBox.Enabled = False
+            usernameBox.Enabled = False
         Else
-            an.Enabled = True
-            am.Enabled = True
+            passwordBox.Enabled = True
+            usernameBox.Enabled = True
         End If
-        ar.Enabled = True
+        saveFolderBox.Enabled = True
         cams.Enabled = True
         vidsize.Enabled = True
-        tb1.Enabled = True
-        bd.Enabled = True
+        sensitivityBar.Enabled = True
+        photoIntervalBox.Enabled = True
 
     End Sub
 
     Private Sub disablesomebuttons()
-        ba.Enabled = False
+        phoneNumberBox.Enabled = False
 
-        an.Enabled = False
-        am.Enabled = False
-        au.Enabled = False
+        passwordBox.Enabled = False
+        usernameBox.Enabled = False
+        changeFolderButton.Enabled = False
         Command6.Enabled = False
-        ah.Enabled = False
-        ai.Enabled = False
-        ar.Enabled = False
+        uploadModeRadio.Enabled = False
+        freeModeRadio.Enabled = False
+        saveFolderBox.Enabled = False
         cams.Enabled = False
         vidsize.Enabled = False
-        tb1.Enabled = False
-        bd.Enabled = False
+        sensitivityBar.Enabled = False
+        photoIntervalBox.Enabled = False
     End Sub
 
-    Private Sub ah_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ah.CheckedChanged
-        If ah.Checked = True Then
+    Private Sub uploadModeRadio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles uploadModeRadio.CheckedChanged
+        If uploadModeRadio.Checked = True Then
             uploadMode = True
 
-            an.Enabled = True
-            am.Enabled = True
-            ba.Enabled = True
-            bg.Text = "You are not currently logged in"
+            passwordBox.Enabled = True
+            usernameBox.Enabled = True
+            phoneNumberBox.Enabled = True
+            loginStatusLabel.Text = "You are not currently logged in"
         Else
             uploadMode = False
-            an.Text = ""
-            am.Text = ""
-            an.Enabled = False
-            am.Enabled = False
-            ba.Enabled = False
-            bg.Text = "Non upload mode choosen"
+            passwordBox.Text = ""
+            usernameBox.Text = ""
+            passwordBox.Enabled = False
+            usernameBox.Enabled = False
+            phoneNumberBox.Enabled = False
+            loginStatusLabel.Text = "Non upload mode choosen"
         End If
     End Sub
 
-    Private Sub ar_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ar.LostFocus
-        If Directory.Exists(ar.Text) = False Then
+    Private Sub saveFolderBox_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles saveFolderBox.LostFocus
+        If Directory.Exists(saveFolderBox.Text) = False Then
             MsgBox("The value entered as Save Location for photos does not exist. Please change it.", MsgBoxStyle.Information, "RalbeBex")
             TabControl1.SelectedTab = TabPage1
-            ar.Text = startupDir
-            ar.SelectionLength = 0
+            saveFolderBox.Text = startupDir
+            saveFolderBox.SelectionLength = 0
         End If
     End Sub
 
-    Private Sub aq_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aq.Click
-        If ah.Checked = True Then
-            If Directory.Exists(ar.Text & "\Sent") Then
-                ag.InitialDirectory = ar.Text & "\Sent"
-                ag.Title = "RalbeBex - Sent photos"
-                ag.Filter = "Image Files(*.JPG)|*.JPG|All files (*.*)|*.*"
-                ag.Multiselect = False
-                If ag.ShowDialog() = DialogResult.OK Then
+    Private Sub viewPhotosButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles viewPhotosButton.Click
+        If uploadModeRadio.Checked = True Then
+            If Directory.Exists(saveFolderBox.Text & "\Sent") Then
+                viewPhotoDialog.InitialDirectory = saveFolderBox.Text & "\Sent"
+                viewPhotoDialog.Title = "RalbeBex - Sent photos"
+                viewPhotoDialog.Filter = "Image Files(*.JPG)|*.JPG|All files (*.*)|*.*"
+                viewPhotoDialog.Multiselect = False
+                If viewPhotoDialog.ShowDialog() = DialogResult.OK Then
                     Dim vcxForm8 As New Form8
                     MyForms.vcxForm8 = vcxForm8
-                    vcxForm8.PictureBox1.Image = Image.FromFile(ag.FileName)
-                    vcxForm8.Label1.Text = ag.FileName
+                    vcxForm8.PictureBox1.Image = Image.FromFile(viewPhotoDialog.FileName)
+                    vcxForm8.Label1.Text = viewPhotoDialog.FileName
                     vcxForm8.Text = "Photos"
                     vcxForm8.ShowDialog()
                 End If
             Else
                 MsgBox("The \Sent folder could not be found." & vbNewLine & "Please check the location you have entered to save any photos.")
-                ag.InitialDirectory = ar.Text
-                ag.Title = "RalbeBex"
-                ag.Filter = "Image Files(*.JPG)|*.JPG|All files (*.*)|*.*"
-                ag.Multiselect = False
-                If ag.ShowDialog() = DialogResult.OK Then
+                viewPhotoDialog.InitialDirectory = saveFolderBox.Text
+                viewPhotoDialog.Title = "RalbeBex"
+                viewPhotoDialog.Filter = "Image Files(*.JPG)|*.JPG|All files (*.*)|*.*"
+                viewPhotoDialog.Multiselect = False
+                If viewPhotoDialog.ShowDialog() = DialogResult.OK Then
                     Dim vcxForm8 As New Form8
                     MyForms.vcxForm8 = vcxForm8
-                    vcxForm8.PictureBox1.Image = Image.FromFile(ag.FileName)
-                    vcxForm8.Label1.Text = ag.FileName
+                    vcxForm8.PictureBox1.Image = Image.FromFile(viewPhotoDialog.FileName)
+                    vcxForm8.Label1.Text = viewPhotoDialog.FileName
                     vcxForm8.Text = "Photos"
                     vcxForm8.ShowDialog()
                 End If
             End If
         Else
 
-            If Directory.Exists(ar.Text & "\NonUpload") Then
-                ag.InitialDirectory = ar.Text & "\NonUpload"
-                ag.Title = "RalbeBex - Sent photos"
-                ag.Filter = "Image Files(*.JPG)|*.JPG|All files (*.*)|*.*"
-                ag.Multiselect = False
-                If ag.ShowDialog() = DialogResult.OK Then
+            If Directory.Exists(saveFolderBox.Text & "\NonUpload") Then
+                viewPhotoDialog.InitialDirectory = saveFolderBox.Text & "\NonUpload"
+                viewPhotoDialog.Title = "RalbeBex - Sent photos"
+                viewPhotoDialog.Filter = "Image Files(*.JPG)|*.JPG|All files (*.*)|*.*"
+                viewPhotoDialog.Multiselect = False
+                If viewPhotoDialog.ShowDialog() = DialogResult.OK Then
                     Dim vcxForm8 As New Form8
                     MyForms.vcxForm8 = vcxForm8
-                    vcxForm8.PictureBox1.Image = Image.FromFile(ag.FileName)
-                    vcxForm8.Label1.Text = ag.FileName
+                    vcxForm8.PictureBox1.Image = Image.FromFile(viewPhotoDialog.FileName)
+                    vcxForm8.Label1.Text = viewPhotoDialog.FileName
                     vcxForm8.Text = "Photos"
                     vcxForm8.ShowDialog()
                 End If
             Else
                 MsgBox("The \NonUpload folder could not be found. " & vbNewLine & "Please check the location you have entered to save any photos.")
-                ag.InitialDirectory = ar.Text
-                ag.Title = "RalbeBex"
-                ag.Filter = "Image Files(*.JPG)|*.JPG|All files (*.*)|*.*"
-                ag.Multiselect = False
-                If ag.ShowDialog() = DialogResult.OK Then
+                viewPhotoDialog.InitialDirectory = saveFolderBox.Text
+                viewPhotoDialog.Title = "RalbeBex"
+                viewPhotoDialog.Filter = "Image Files(*.JPG)|*.JPG|All files (*.*)|*.*"
+                viewPhotoDialog.Multiselect = False
+                If viewPhotoDialog.ShowDialog() = DialogResult.OK Then
                     Dim vcxForm8 As New Form8
                     MyForms.vcxForm8 = vcxForm8
-                    vcxForm8.PictureBox1.Image = Image.FromFile(ag.FileName)
-                    vcxForm8.Label1.Text = ag.FileName
+                    vcxForm8.PictureBox1.Image = Image.FromFile(viewPhotoDialog.FileName)
+                    vcxForm8.Label1.Text = viewPhotoDialog.FileName
                     vcxForm8.Text = "Photos"
                     vcxForm8.ShowDialog()
                 End If
@@ -975,29 +973,28 @@ L0:
 
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bc.Click
+    Private Sub smsNextButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smsNextButton.Click
         TabControl1.SelectedTab = TabPage3
-        be.Focus()
+        monitorBackButton.Focus()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bb.Click
+    Private Sub smsBackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smsBackButton.Click
         TabControl1.SelectedTab = TabPage2
-        ay.Focus()
+        cameraBackButton.Focus()
     End Sub
 
-    Private Sub btext()
+    Private Sub SendTextAlert()
 
-        If ba.Text <> "" Then
-            If IsNumeric(ba.Text) Then
-                If Len(ba.Text) > 7 Then
+        If phoneNumberBox.Text <> "" Then
+            If IsNumeric(phoneNumberBox.Text) Then
+                If Len(phoneNumberBox.Text) > 7 Then
 
-                    Dim tt As String
-                    Dim srv1 As New System.Net.WebClient
-                    Dim tx As String
+                    Dim url As String
+                    Dim sentTime As String
 
-                    tx = Format(Now, "dd-MMM-yy HH:mm:ss")
-                    tt = "http://www.ralbebex.example/chksms_sent.php?fusername=" & Uri.EscapeDataString(Me.am.Text) & "&email=" & Uri.EscapeDataString(Me.ba.Text) & "&t=" & tx
-                    Dim req1 As WebRequest = WebRequest.Create(tt)   'Creates a WebRequest
+                    sentTime = Format(Now, "dd-MMM-yy HH:mm:ss")
+                    url = "http://www.ralbebex.example/chksms_sent.php?fusername=" & Uri.EscapeDataString(Me.usernameBox.Text) & "&email=" & Uri.EscapeDataString(Me.phoneNumberBox.Text) & "&t=" & sentTime
+                    Dim req1 As WebRequest = WebRequest.Create(url)   'Creates a WebRequest
 
                     Dim res1 As WebResponse 'Creates a WebResponse
                     Dim stream1 As Stream 'Creates a stream to get the respone
@@ -1009,41 +1006,41 @@ L0:
                         Exit Sub
                     End Try
                     Dim rd As New StreamReader(stream1)
-                    Dim out As Integer
-                    out = rd.ReadLine
+                    Dim messagesSent As Integer
+                    messagesSent = rd.ReadLine
                     rd.Close()
 
-                    Select Case out
+                    Select Case messagesSent
                         Case "0"
                             Status("Your limit of 10 text messages has been reached")
                             Status("No text message has been sent")
                         Case Else
-                            Status("A text message has been sent to " & ba.Text)
-                            Status("You have " & CStr(10 - out) & " messages left")
+                            Status("A text message has been sent to " & phoneNumberBox.Text)
+                            Status("You have " & CStr(10 - messagesSent) & " messages left")
                     End Select
                 End If
             End If
         End If
     End Sub
 
-    Public Sub bq()
+    Public Sub ShowFolderSizes()
         Dim sizeCounter As New clsSizes
-        Dim s1 As Long = 0
-        Dim s2 As Long = 0
-        Dim s3 As Long = 0
-        If Directory.Exists(ar.Text & "\Sent") Then
-            s1 = sizeCounter.getSizes(ar.Text & "\Sent")
+        Dim sentSize As Long = 0
+        Dim pendingSize As Long = 0
+        Dim nonUploadSize As Long = 0
+        If Directory.Exists(saveFolderBox.Text & "\Sent") Then
+            sentSize = sizeCounter.getSizes(saveFolderBox.Text & "\Sent")
         End If
-        If Directory.Exists(ar.Text & "\Pending") Then
-            s2 = sizeCounter.getSizes(ar.Text & "\Pending")
+        If Directory.Exists(saveFolderBox.Text & "\Pending") Then
+            pendingSize = sizeCounter.getSizes(saveFolderBox.Text & "\Pending")
         End If
-        If Directory.Exists(ar.Text & "\NonUpload") Then
-            s3 = sizeCounter.getSizes(ar.Text & "\NonUpload")
+        If Directory.Exists(saveFolderBox.Text & "\NonUpload") Then
+            nonUploadSize = sizeCounter.getSizes(saveFolderBox.Text & "\NonUpload")
         End If
-        MsgBox("Your Sent folder is          : " & Format(s1 / 1024, "#,##0") & "k in size" + vbNewLine + "Your Pending folder is     : " & Format(s2 / 1024, "#,##0") & "k in size " + vbNewLine + "Your NonUpload folder is: " & Format(s3 / 1024, "#,##0") & "k in size")
+        MsgBox("Your Sent folder is          : " & Format(sentSize / 1024, "#,##0") & "k in size" + vbNewLine + "Your Pending folder is     : " & Format(pendingSize / 1024, "#,##0") & "k in size " + vbNewLine + "Your NonUpload folder is: " & Format(nonUploadSize / 1024, "#,##0") & "k in size")
     End Sub
 
-    Private Sub al_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles al.Click
+    Private Sub createAccountButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles createAccountButton.Click
         Process.Start("www.ralbebex.example/signup.php")
     End Sub
 End Class

@@ -18,33 +18,33 @@ Public Class FreeModeTests
 
 	<Fact>
 	Public Sub ModePageFreeThenNextLeadsToFileSettings()
-		wizard.ai.Checked = True
-		wizard.ak.PerformClick()
+		wizard.freeModeRadio.Checked = True
+		wizard.modeNextButton.PerformClick()
 		Assert.Same(wizard.TabPage1, wizard.TabControl1.SelectedTab)
-		Assert.Equal("Non upload mode choosen", wizard.bg.Text)
-		Assert.False(wizard.am.Enabled)
+		Assert.Equal("Non upload mode choosen", wizard.loginStatusLabel.Text)
+		Assert.False(wizard.usernameBox.Enabled)
 	End Sub
 
 	<Fact>
 	Public Sub FileSettingsRefusesAMissingFolderTakesAChosenOneAndShowsASavedPhoto()
-		wizard.ai.Checked = True
-		wizard.ak.PerformClick()
-		Dim startup As String = wizard.ar.Text
-		wizard.ar.Text = "/no/such/folder"
-		wizard.ar.Focus()
-		wizard.aw.Focus()
+		wizard.freeModeRadio.Checked = True
+		wizard.modeNextButton.PerformClick()
+		Dim startup As String = wizard.saveFolderBox.Text
+		wizard.saveFolderBox.Text = "/no/such/folder"
+		wizard.saveFolderBox.Focus()
+		wizard.fileSettingsNextButton.Focus()
 		Pump(300)
 		Assert.Contains(Dialogs, Function(d) d.Contains("does not exist"))
-		Assert.Equal(startup, wizard.ar.Text)
+		Assert.Equal(startup, wizard.saveFolderBox.Text)
 
 		Dim chosen As String = NewFolder()
 		AnswerNext(Function(dialog)
-					   wizard.af.SelectedPath = chosen
-					   CType(Field(wizard.af, "okButton"), Button).PerformClick()
+					   wizard.saveFolderDialog.SelectedPath = chosen
+					   CType(Field(wizard.saveFolderDialog, "okButton"), Button).PerformClick()
 					   Return True
 				   End Function)
-		wizard.au.PerformClick()
-		Assert.Equal(chosen, wizard.ar.Text)
+		wizard.changeFolderButton.PerformClick()
+		Assert.Equal(chosen, wizard.saveFolderBox.Text)
 
 		Directory.CreateDirectory(Path.Combine(chosen, "NonUpload"))
 		Dim photo As String = Path.Combine(chosen, "NonUpload", "photo.jpg")
@@ -52,11 +52,11 @@ Public Class FreeModeTests
 			image.Save(photo, Imaging.ImageFormat.Jpeg)
 		End Using
 		AnswerNext(Function(dialog)
-					   CType(Field(wizard.ag, "fileNameComboBox"), ComboBox).Text = photo
-					   CType(Field(wizard.ag, "openSaveButton"), Button).PerformClick()
+					   CType(Field(wizard.viewPhotoDialog, "fileNameComboBox"), ComboBox).Text = photo
+					   CType(Field(wizard.viewPhotoDialog, "openSaveButton"), Button).PerformClick()
 					   Return True
 				   End Function)
-		wizard.aq.PerformClick()
+		wizard.viewPhotosButton.PerformClick()
 		Assert.Equal(photo, MyForms.vcxForm8.Label1.Text)
 		Assert.Equal(New Size(40, 30), MyForms.vcxForm8.PictureBox1.Image.Size)
 		Assert.Contains(Dialogs, Function(d) d.StartsWith("Form8"))
@@ -73,9 +73,9 @@ Public Class FreeModeTests
 		Assert.True(camera.Connected)
 		Assert.Equal(Color.Gray.ToArgb(), CType(camera.BackgroundImage, Bitmap).GetPixel(1, 1).ToArgb())
 
-		wizard.tb1.Value = 40
-		wizard.tb1.GetType().GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(wizard.tb1, {EventArgs.Empty})
-		Assert.Equal("40", wizard.ax.Text)
+		wizard.sensitivityBar.Value = 40
+		wizard.sensitivityBar.GetType().GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(wizard.sensitivityBar, {EventArgs.Empty})
+		Assert.Equal("40", wizard.sensitivityBox.Text)
 
 		wizard.Command6.PerformClick()
 		Assert.Contains(Dialogs, Function(d) d.Contains("Camera: B still"))
@@ -84,25 +84,25 @@ Public Class FreeModeTests
 	<Fact>
 	Public Sub SmsPageNextAndBack()
 		wizard.TabControl1.SelectedTab = wizard.TabPage5
-		wizard.bc.PerformClick()
+		wizard.smsNextButton.PerformClick()
 		Assert.Same(wizard.TabPage3, wizard.TabControl1.SelectedTab)
 		wizard.TabControl1.SelectedTab = wizard.TabPage5
-		wizard.bb.PerformClick()
+		wizard.smsBackButton.PerformClick()
 		Assert.Same(wizard.TabPage2, wizard.TabControl1.SelectedTab)
 	End Sub
 
 	<Fact>
 	Public Sub MonitoringInFreeModePhotographsMotionAndRegularlyThenReportsTheFolders()
 		Dim folder As String = NewFolder()
-		wizard.ai.Checked = True
-		wizard.ak.PerformClick()
-		wizard.ar.Text = folder
+		wizard.freeModeRadio.Checked = True
+		wizard.modeNextButton.PerformClick()
+		wizard.saveFolderBox.Text = folder
 		wizard.vidsize.SelectedIndex = 0
 		wizard.TabControl1.SelectedTab = wizard.TabPage3
-		wizard.bf.PerformClick()
+		wizard.monitorButton.PerformClick()
 		Assert.Contains(Dialogs, Function(d) d.StartsWith("Form6: Motion Detection will begin in 10 seconds"))
-		Assert.Equal("STOP", wizard.bf.Text)
-		Assert.Equal(21600000, wizard.ad.Interval)
+		Assert.Equal("STOP", wizard.monitorButton.Text)
+		Assert.Equal(21600000, wizard.regularPhotoTimer.Interval)
 		Dim photos As Func(Of String()) = Function() Directory.GetFiles(Path.Combine(folder, "NonUpload"))
 		PumpUntil(Function() photos().Length >= 2)
 		Using photo As Image = Image.FromFile(photos()(0))
@@ -115,11 +115,11 @@ Public Class FreeModeTests
 		Dim still As Integer = photos().Length
 		Pump(1000)
 		Assert.Equal(still, photos().Length)
-		wizard.ad.GetType().GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(wizard.ad, {EventArgs.Empty})
+		wizard.regularPhotoTimer.GetType().GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(wizard.regularPhotoTimer, {EventArgs.Empty})
 		Assert.Equal(still + 1, photos().Length)
 
-		wizard.bf.PerformClick()
-		Assert.Equal("BEGIN MONITORING", wizard.bf.Text)
+		wizard.monitorButton.PerformClick()
+		Assert.Equal("BEGIN MONITORING", wizard.monitorButton.Text)
 		Assert.Contains(Dialogs, Function(d) d.Contains("Your NonUpload folder is: ") And d.Contains("Your Sent folder is          : 0k"))
 		Dim log As String = MyForms.vcxForm2.txtStatus.Text
 		Assert.Contains("Awaiting motion detection..", log)

@@ -40,7 +40,7 @@ Public Class StartTests
 		Dim cameras As New Dictionary(Of String, Color())
 		cameras("Porch") = {Color.Red}
 		Dim wizard As Form3 = StartForms(cameras)
-		Dim close As Point = wizard.aj.PointToScreen(New Point(wizard.aj.Width \ 2, wizard.aj.Height \ 2))
+		Dim close As Point = wizard.closeButton.PointToScreen(New Point(wizard.closeButton.Width \ 2, wizard.closeButton.Height \ 2))
 		Finish()
 		Using program As Process = Process.Start(New ProcessStartInfo("mono", "WindowsApplication1.exe") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory})
 			Dim until As Date = Date.Now.AddSeconds(60)

@@ -10,9 +10,9 @@ Public Class UploadModeTests
 		cameras("A moving") = {Color.Black, Color.White}
 		cameras("B still") = {Color.Gray, Color.Gray}
 		wizard = StartForms(cameras)
-		wizard.ah.Checked = True
-		wizard.ak.PerformClick()
-		wizard.ar.Text = folder
+		wizard.uploadModeRadio.Checked = True
+		wizard.modeNextButton.PerformClick()
+		wizard.saveFolderBox.Text = folder
 	End Sub
 
 	Public Sub Dispose() Implements IDisposable.Dispose
@@ -27,10 +27,10 @@ Public Class UploadModeTests
 	End Property
 
 	Private Sub Begin(ByVal user As String, ByVal password As String)
-		wizard.am.Text = user
-		wizard.an.Text = password
+		wizard.usernameBox.Text = user
+		wizard.passwordBox.Text = password
 		wizard.TabControl1.SelectedTab = wizard.TabPage3
-		wizard.bf.PerformClick()
+		wizard.monitorButton.PerformClick()
 	End Sub
 
 	Private Function Files(ByVal subfolder As String) As String()
@@ -40,22 +40,22 @@ Public Class UploadModeTests
 	<Fact>
 	Public Sub LoginPageRefusesAngleBracketsGoesOnOtherwiseAndGoesBack()
 		For Each login In {({"bob<x", "pw1"}), ({"bob", "pw>1"})}
-			wizard.am.Text = login(0)
-			wizard.an.Text = login(1)
-			wizard.ap.PerformClick()
+			wizard.usernameBox.Text = login(0)
+			wizard.passwordBox.Text = login(1)
+			wizard.loginNextButton.PerformClick()
 			Assert.Same(wizard.TabPage0, wizard.TabControl1.SelectedTab)
-			Assert.Equal("", wizard.am.Text & wizard.an.Text)
+			Assert.Equal("", wizard.usernameBox.Text & wizard.passwordBox.Text)
 		Next
 		Assert.Equal(2, Dialogs.Where(Function(d) d.EndsWith("Invalid Username entered.")).Count())
 		For Each login In {({"carol", ""}), ({"carol", "secret9"})}
 			wizard.TabControl1.SelectedTab = wizard.TabPage0
-			wizard.am.Text = login(0)
-			wizard.an.Text = login(1)
-			wizard.ap.PerformClick()
+			wizard.usernameBox.Text = login(0)
+			wizard.passwordBox.Text = login(1)
+			wizard.loginNextButton.PerformClick()
 			Assert.Same(wizard.TabPage1, wizard.TabControl1.SelectedTab)
 		Next
 		wizard.TabControl1.SelectedTab = wizard.TabPage0
-		wizard.ao.PerformClick()
+		wizard.loginBackButton.PerformClick()
 		Assert.Same(wizard.TabPage4, wizard.TabControl1.SelectedTab)
 	End Sub
 
@@ -67,22 +67,22 @@ Public Class UploadModeTests
 		For Each login In {({"", "pw"}), ({"a<b", "pw"}), ({"nobody", "pw"}), ({"wrongpw", "wrong"}), ({"unpaid", "pw"}), ({"full", "pw"})}
 			Begin(login(0), login(1))
 			Pump(100)
-			Assert.Equal("BEGIN MONITORING", wizard.bf.Text)
+			Assert.Equal("BEGIN MONITORING", wizard.monitorButton.Text)
 		Next
 		Assert.Equal(2, Dialogs.Where(Function(d) d.EndsWith("Invalid Username entered.")).Count())
 		Assert.Contains(Dialogs, Function(d) d.Contains("Login name invalid."))
 		Assert.Contains(Dialogs, Function(d) d.Contains("Password invalid."))
 		Assert.Contains("Account has not been activated or has expired.", Log)
 		Assert.Contains("Your space limit of .00meg has been exceeded.", Log)
-		Assert.Equal("Space limit exceeded", wizard.bg.Text)
+		Assert.Equal("Space limit exceeded", wizard.loginStatusLabel.Text)
 	End Sub
 
 	<Fact>
 	Public Sub MotionTakesAPendingPhotoAndSendsOneTextMessage()
 		Account("mover", "pw", True, 50000000, 0)
-		wizard.ba.Text = "447700900123"
+		wizard.phoneNumberBox.Text = "447700900123"
 		Begin("mover", "pw")
-		Assert.Equal("DISCONNECT", wizard.bf.Text)
+		Assert.Equal("DISCONNECT", wizard.monitorButton.Text)
 		Assert.Contains(Dialogs, Function(d) d.StartsWith("Form6"))
 		PumpUntil(Function() Log.Contains("Photo saved as " & folder & "\Pending\mover"))
 		Pump(1500)
@@ -110,10 +110,10 @@ Public Class UploadModeTests
 		Dim before As Integer = Files("Sent").Length
 		Dim tick As Reflection.MethodInfo = GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 		Threading.Thread.Sleep(1000)
-		tick.Invoke(wizard.ad, {EventArgs.Empty})
-		tick.Invoke(wizard.ab, {EventArgs.Empty})
+		tick.Invoke(wizard.regularPhotoTimer, {EventArgs.Empty})
+		tick.Invoke(wizard.pendingUploadTimer, {EventArgs.Empty})
 		Threading.Thread.Sleep(2000)
-		tick.Invoke(wizard.ad, {EventArgs.Empty})
+		tick.Invoke(wizard.regularPhotoTimer, {EventArgs.Empty})
 		PumpUntil(Function() Files("Sent").Length = before + 2 AndAlso Files("Pending").Length = 0)
 		For Each sent In Files("Sent")
 			Assert.Equal(File.ReadAllBytes(sent), File.ReadAllBytes(Path.Combine(Environment.GetEnvironmentVariable("STUB_FTP_DIR"), Path.GetFileName(sent))))
@@ -124,26 +124,26 @@ Public Class UploadModeTests
 	Public Sub UploadStopsMonitoringWhenTheSpaceRunsOutOrTheAccountExpires()
 		Account("small", "pw", True, 1000, 0)
 		Begin("small", "pw")
-		PumpUntil(Function() wizard.bg.Text = "Space limit exceeded.")
-		Assert.False(wizard.bf.Enabled)
-		Assert.False(wizard.aa.Enabled)
+		PumpUntil(Function() wizard.loginStatusLabel.Text = "Space limit exceeded.")
+		Assert.False(wizard.monitorButton.Enabled)
+		Assert.False(wizard.uploadMotionTimer.Enabled)
 		Assert.Contains("has been exceeded.", Log)
 
-		wizard.bf.Enabled = True
-		wizard.bf.Text = "BEGIN MONITORING"
+		wizard.monitorButton.Enabled = True
+		wizard.monitorButton.Text = "BEGIN MONITORING"
 		Account("lapsing", "pw", True, 50000000, 0)
 		Begin("lapsing", "pw")
 		Account("lapsing", "pw", False, 50000000, 0)
 		PumpUntil(Function() Dialogs.Any(Function(d) d.Contains("Your account has expired.")))
-		Assert.Equal("BEGIN MONITORING", wizard.bf.Text)
-		Assert.False(wizard.aa.Enabled)
+		Assert.Equal("BEGIN MONITORING", wizard.monitorButton.Text)
+		Assert.False(wizard.uploadMotionTimer.Enabled)
 
 		Account("nospace", "pw", True, 0, 0)
 		Begin("nospace", "pw")
 		PumpUntil(Function() Log.Contains("Error writing space allocations."))
 		PumpUntil(Function() Log.EndsWith("Disconnected" & vbNewLine & "A problem occured when attempting to add filename to database" & vbNewLine))
-		Assert.Equal("BEGIN MONITORING", wizard.bf.Text)
-		Assert.False(wizard.aa.Enabled)
+		Assert.Equal("BEGIN MONITORING", wizard.monitorButton.Text)
+		Assert.False(wizard.uploadMotionTimer.Enabled)
 		Assert.DoesNotContain(Dialogs, Function(d) d.StartsWith("Form5"))
 	End Sub
 
@@ -153,8 +153,8 @@ Public Class UploadModeTests
 		wizard.cams.SelectedIndex = 1
 		Begin("idle", "pw")
 		Dim tick As Reflection.MethodInfo = GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-		tick.Invoke(wizard.ac, {EventArgs.Empty})
-		tick.Invoke(wizard.ac, {EventArgs.Empty})
+		tick.Invoke(wizard.inactivityTimer, {EventArgs.Empty})
+		tick.Invoke(wizard.inactivityTimer, {EventArgs.Empty})
 		Assert.Contains("Inactivity confirmed. Closing connections", Log)
 		Assert.Contains("Motion sensing active..", Log)
 
@@ -164,10 +164,10 @@ Public Class UploadModeTests
 					   uploading.SetValue(wizard, False)
 					   Return False
 				   End Function)
-		wizard.bf.PerformClick()
+		wizard.monitorButton.PerformClick()
 		Assert.Contains(Dialogs, Function(d) d.StartsWith("Form5"))
 		Assert.Contains(Dialogs, Function(d) d.Contains("Your Pending folder is"))
 		Assert.EndsWith("Disconnected" & vbNewLine, Log)
-		Assert.Equal("BEGIN MONITORING", wizard.bf.Text)
+		Assert.Equal("BEGIN MONITORING", wizard.monitorButton.Text)
 	End Sub
 End Class
