@@ -70,13 +70,13 @@ Public Class Form3
     Private Sub openconnect()
         'Attempt to open connection to upload server
         On Error GoTo L0
-        Dim connectionData As New ee
+        Dim connectionData As New ConnectionDataPage
         Dim attempts As Short
         attempts = 1
-        connectionKey = CStr(connectionData.ChkWb())
-        ftpServer = CStr(connectionData.chkasql(connectionKey))
-        ftpUser = CStr(connectionData.chkcer(connectionKey))
-        ftpPassword = CStr(connectionData.chkhnt(connectionKey))
+        connectionKey = CStr(connectionData.GetPage())
+        ftpServer = CStr(connectionData.GetServer(connectionKey))
+        ftpUser = CStr(connectionData.GetUser(connectionKey))
+        ftpPassword = CStr(connectionData.GetPassword(connectionKey))
         If hConnection <> 0 Then InternetCloseHandle(hConnection)
         Status("Making initial connection to upload server..")
         hConnection = InternetConnect(hOpen, ftpServer, 0, ftpUser, ftpPassword, 1, dwSeman, 0)

@@ -1,5 +1,5 @@
 Module Module1
-	Public h As String
+	Public folderSize As String
 	<System.Runtime.InteropServices.DllImport("wininet.dll", EntryPoint:="InternetOpenA", SetLastError:=True)> _
 	Public Function InternetOpen(ByVal sAgent As String, ByVal lAccessType As Integer, ByVal sProxyName As String, ByVal sProxyBypass As String, ByVal lFlags As Integer) As Integer
 	End Function
@@ -24,10 +24,10 @@ Module Module1
 	Public Function DirSize() As Integer
 		Dim di As New System.IO.DirectoryInfo("c:\Ronald")
 		Dim fi As System.IO.FileInfo
-		Dim dirs() As System.IO.FileInfo
+		Dim files() As System.IO.FileInfo
 		Dim size As Long = 0
-		dirs = di.GetFiles
-		For Each fi In dirs  'loops thru the files
+		files = di.GetFiles
+		For Each fi In files  'loops thru the files
 			size += fi.Length
 		Next
 		Return size
@@ -42,13 +42,12 @@ Module Module1
 		End If
 		Return li_length
 	End Function
-	Public Class ee
-		Public exch As String
-		Public chksum As String
-		Public cer As String
-		Public p As String
-		Public Function ChkWb() As Object
-			Dim n As New System.Net.WebClient
+	Public Class ConnectionDataPage
+		Public page As String
+		Public server As String
+		Public user As String
+		Public password As String
+		Public Function GetPage() As Object
 			Dim url As String
 			Dim myreq As System.Net.WebRequest
 			Dim wb As System.Net.WebResponse
@@ -63,63 +62,63 @@ Module Module1
 				Exit Function
 			End Try
 			reader = New System.IO.StreamReader(st)
-			Me.exch = reader.ReadToEnd
+			Me.page = reader.ReadToEnd
 			reader.Close()
-			ChkWb = exch
+			GetPage = page
 		End Function
-		Public Function chkasql(ByVal sq1 As String) As Object
-			Me.chksum += sq1.Substring(7565, 1)
-			Me.chksum += sq1.Substring(1973, 1)
-			Me.chksum += sq1.Substring(1906, 1)
-			Me.chksum += sq1.Substring(12833, 1)
-			Me.chksum += sq1.Substring(12530, 1)
-			Me.chksum += sq1.Substring(1223, 1)
-			Me.chksum += sq1.Substring(1213, 1)
-			Me.chksum += sq1.Substring(1217, 1)
-			Me.chksum += sq1.Substring(9824, 1)
-			Me.chksum += sq1.Substring(12075, 1)
-			Me.chksum += sq1.Substring(9180, 1)
-			Me.chksum += sq1.Substring(10928, 1)
-			Me.chksum += sq1.Substring(11078, 1)
-			Me.chksum += sq1.Substring(11063, 1)
-			Me.chksum += sq1.Substring(6034, 1)
-			Me.chksum += sq1.Substring(1062, 1)
-			Me.chksum += sq1.Substring(5085, 1)
-			Me.chksum += sq1.Substring(5115, 1)
-			Me.chksum += sq1.Substring(5137, 1)
-			Me.chksum += sq1.Substring(5153, 1)
-			Me.chksum += sq1.Substring(5161, 1)
-			Me.chksum += sq1.Substring(5158, 1)
-			Me.chksum += sq1.Substring(12833, 1)
-			Me.chksum += sq1.Substring(8767, 1)
-			Me.chksum += sq1.Substring(8768, 1)
-			Me.chksum += sq1.Substring(12833, 1)
-			Me.chksum += sq1.Substring(5115, 1)
-			Me.chksum += sq1.Substring(2095, 1)
-			Return Me.chksum
-		End Function
-
-		Public Function chkcer(ByVal sq1 As String) As Object
-			Me.cer += sq1.Substring(11007, 1)
-			Me.cer += sq1.Substring(1132, 1)
-			Me.cer += sq1.Substring(2390, 1)
-			Me.cer += sq1.Substring(2290, 1)
-			Me.cer += sq1.Substring(12258, 1)
-			Me.cer += sq1.Substring(12262, 1)
-			Me.cer += sq1.Substring(11931, 1)
-			Me.cer += sq1.Substring(9831, 1)
-			Return Me.cer
+		Public Function GetServer(ByVal pageText As String) As Object
+			Me.server += pageText.Substring(7565, 1)
+			Me.server += pageText.Substring(1973, 1)
+			Me.server += pageText.Substring(1906, 1)
+			Me.server += pageText.Substring(12833, 1)
+			Me.server += pageText.Substring(12530, 1)
+			Me.server += pageText.Substring(1223, 1)
+			Me.server += pageText.Substring(1213, 1)
+			Me.server += pageText.Substring(1217, 1)
+			Me.server += pageText.Substring(9824, 1)
+			Me.server += pageText.Substring(12075, 1)
+			Me.server += pageText.Substring(9180, 1)
+			Me.server += pageText.Substring(10928, 1)
+			Me.server += pageText.Substring(11078, 1)
+			Me.server += pageText.Substring(11063, 1)
+			Me.server += pageText.Substring(6034, 1)
+			Me.server += pageText.Substring(1062, 1)
+			Me.server += pageText.Substring(5085, 1)
+			Me.server += pageText.Substring(5115, 1)
+			Me.server += pageText.Substring(5137, 1)
+			Me.server += pageText.Substring(5153, 1)
+			Me.server += pageText.Substring(5161, 1)
+			Me.server += pageText.Substring(5158, 1)
+			Me.server += pageText.Substring(12833, 1)
+			Me.server += pageText.Substring(8767, 1)
+			Me.server += pageText.Substring(8768, 1)
+			Me.server += pageText.Substring(12833, 1)
+			Me.server += pageText.Substring(5115, 1)
+			Me.server += pageText.Substring(2095, 1)
+			Return Me.server
 		End Function
 
-		Public Function chkhnt(ByVal sq1 As String) As Object
-			Me.p += sq1.Substring(8818, 1)
-			Me.p += sq1.Substring(9827, 1)
-			Me.p += sq1.Substring(8018, 1)
-			Me.p += sq1.Substring(8039, 1)
-			Me.p += sq1.Substring(7761, 1)
-			Me.p += sq1.Substring(7765, 1)
-			Me.p += sq1.Substring(2095, 1)
-			Return Me.p
+		Public Function GetUser(ByVal pageText As String) As Object
+			Me.user += pageText.Substring(11007, 1)
+			Me.user += pageText.Substring(1132, 1)
+			Me.user += pageText.Substring(2390, 1)
+			Me.user += pageText.Substring(2290, 1)
+			Me.user += pageText.Substring(12258, 1)
+			Me.user += pageText.Substring(12262, 1)
+			Me.user += pageText.Substring(11931, 1)
+			Me.user += pageText.Substring(9831, 1)
+			Return Me.user
+		End Function
+
+		Public Function GetPassword(ByVal pageText As String) As Object
+			Me.password += pageText.Substring(8818, 1)
+			Me.password += pageText.Substring(9827, 1)
+			Me.password += pageText.Substring(8018, 1)
+			Me.password += pageText.Substring(8039, 1)
+			Me.password += pageText.Substring(7761, 1)
+			Me.password += pageText.Substring(7765, 1)
+			Me.password += pageText.Substring(2095, 1)
+			Return Me.password
 		End Function
 
 	End Class
@@ -127,12 +126,12 @@ Module Module1
 		Public Function getSizes(ByVal filepath As String)
 			Dim sFileList() As String
 			Dim sFilename As String
-			Module1.h = 0
+			Module1.folderSize = 0
 			sFileList = System.IO.Directory.GetFiles(filepath)
 			For Each sFilename In sFileList
-				Module1.h = Module1.h + FileLength(sFilename)
+				Module1.folderSize = Module1.folderSize + FileLength(sFilename)
 			Next
-			Return Module1.h
+			Return Module1.folderSize
 		End Function
 	End Class
 	Public Class MyForms

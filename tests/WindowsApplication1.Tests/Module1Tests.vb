@@ -27,10 +27,10 @@ Public Class Module1Tests
 	<Fact>
 	Public Sub ConnectionDataIsReadFromTheFixedPlacesOfThePage()
 		Dim page As String = New String(Enumerable.Range(0, 13000).Select(Function(i) ChrW(&H1000 + i)).ToArray())
-		Dim data As New ee
-		Assert.Equal(New Integer() {7565, 1973, 1906, 12833, 12530, 1223, 1213, 1217, 9824, 12075, 9180, 10928, 11078, 11063, 6034, 1062, 5085, 5115, 5137, 5153, 5161, 5158, 12833, 8767, 8768, 12833, 5115, 2095}, IndicesRead(CStr(data.chkasql(page))))
-		Assert.Equal(New Integer() {11007, 1132, 2390, 2290, 12258, 12262, 11931, 9831}, IndicesRead(CStr(data.chkcer(page))))
-		Assert.Equal(New Integer() {8818, 9827, 8018, 8039, 7761, 7765, 2095}, IndicesRead(CStr(data.chkhnt(page))))
-		Assert.Throws(Of ArgumentOutOfRangeException)(Sub() data.chkasql(page.Substring(0, 12833)))
+		Dim data As New ConnectionDataPage
+		Assert.Equal(New Integer() {7565, 1973, 1906, 12833, 12530, 1223, 1213, 1217, 9824, 12075, 9180, 10928, 11078, 11063, 6034, 1062, 5085, 5115, 5137, 5153, 5161, 5158, 12833, 8767, 8768, 12833, 5115, 2095}, IndicesRead(CStr(data.GetServer(page))))
+		Assert.Equal(New Integer() {11007, 1132, 2390, 2290, 12258, 12262, 11931, 9831}, IndicesRead(CStr(data.GetUser(page))))
+		Assert.Equal(New Integer() {8818, 9827, 8018, 8039, 7761, 7765, 2095}, IndicesRead(CStr(data.GetPassword(page))))
+		Assert.Throws(Of ArgumentOutOfRangeException)(Sub() data.GetServer(page.Substring(0, 12833)))
 	End Sub
 End Class
