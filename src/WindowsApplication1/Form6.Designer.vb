@@ -12,7 +12,7 @@ Partial Class Form6
 		MyBase.Dispose(disposing)
 	End Sub
 	Friend WithEvents Label1 As System.Windows.Forms.Label
-	Friend WithEvents aa As System.Windows.Forms.Timer
+	Friend WithEvents closeTimer As System.Windows.Forms.Timer
 
 	'Required by the Windows Form Designer
 	Private components As System.ComponentModel.IContainer
@@ -20,7 +20,7 @@ Partial Class Form6
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
 		Me.components = New System.ComponentModel.Container
 		Me.Label1 = New System.Windows.Forms.Label
-		Me.aa = New System.Windows.Forms.Timer(Me.components)
+		Me.closeTimer = New System.Windows.Forms.Timer(Me.components)
 		Me.SuspendLayout()
 		'
 		'Label1
@@ -33,10 +33,10 @@ Partial Class Form6
 		Me.Label1.Text = "Motion Detection will begin in 10 seconds"
 		Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 		'
-		'aa
+		'closeTimer
 		'
-		Me.aa.Enabled = True
-		Me.aa.Interval = 10000
+		Me.closeTimer.Enabled = True
+		Me.closeTimer.Interval = 10000
 		'
 		'Form6
 		'
