@@ -6,260 +6,260 @@ namespace VIDEOCAPXLib {
     
     [ClassInterfaceAttribute(((short)(0)))]
     [GuidAttribute("912FB007-DD9A-11D3-BD8D-DAAFCB8D9378")]
-    [TypeLibTypeAttribute(((short)(38)))]
+    [TypeLibTypeAttribute(38)]
     [ComSourceInterfacesAttribute("VIDEOCAPXLib._DVideoCapXEvents\0\0")]
     [ComImportAttribute()]
     public class VideoCapXClass : _DVideoCapX, VideoCapX, _DVideoCapXEvents_Event {
         
-        [DispIdAttribute(((int)(1)))]
+        [DispIdAttribute(1)]
         public virtual extern bool CapTimeLimitEnabled {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(1)))]
+            [DispIdAttribute(1)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(1)))]
+            [DispIdAttribute(1)]
             set;
         }
 
-        [DispIdAttribute(((int)(2)))]
+        [DispIdAttribute(2)]
         public virtual extern int CapTimeLimit {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(2)))]
+            [DispIdAttribute(2)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(2)))]
+            [DispIdAttribute(2)]
             set;
         }
 
-        [DispIdAttribute(((int)(3)))]
+        [DispIdAttribute(3)]
         public virtual extern int VideoCodecQuality {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(3)))]
+            [DispIdAttribute(3)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(3)))]
+            [DispIdAttribute(3)]
             set;
         }
 
-        [DispIdAttribute(((int)(4)))]
+        [DispIdAttribute(4)]
         public virtual extern string ServerPassword {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
             [return: MarshalAs(UnmanagedType.BStr)]
-            [DispIdAttribute(((int)(4)))]
+            [DispIdAttribute(4)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
             [param: MarshalAs(UnmanagedType.BStr)]
-            [DispIdAttribute(((int)(4)))]
+            [DispIdAttribute(4)]
             set;
         }
 
-        [DispIdAttribute(((int)(5)))]
+        [DispIdAttribute(5)]
         public virtual extern int DebugMode {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(5)))]
+            [DispIdAttribute(5)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(5)))]
+            [DispIdAttribute(5)]
             set;
         }
 
-        [DispIdAttribute(((int)(6)))]
+        [DispIdAttribute(6)]
         public virtual extern bool FTPPassiveMode {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(6)))]
+            [DispIdAttribute(6)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(6)))]
+            [DispIdAttribute(6)]
             set;
         }
 
-        [DispIdAttribute(((int)(7)))]
+        [DispIdAttribute(7)]
         public virtual extern string CapFilename {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
             [return: MarshalAs(UnmanagedType.BStr)]
-            [DispIdAttribute(((int)(7)))]
+            [DispIdAttribute(7)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
             [param: MarshalAs(UnmanagedType.BStr)]
-            [DispIdAttribute(((int)(7)))]
+            [DispIdAttribute(7)]
             set;
         }
 
-        [DispIdAttribute(((int)(8)))]
+        [DispIdAttribute(8)]
         public virtual extern bool CaptureAudio {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(8)))]
+            [DispIdAttribute(8)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(8)))]
+            [DispIdAttribute(8)]
             set;
         }
 
-        [DispIdAttribute(((int)(9)))]
+        [DispIdAttribute(9)]
         public virtual extern bool Connected {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(9)))]
+            [DispIdAttribute(9)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(9)))]
+            [DispIdAttribute(9)]
             set;
         }
 
-        [DispIdAttribute(((int)(10)))]
+        [DispIdAttribute(10)]
         public virtual extern bool Preview {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(10)))]
+            [DispIdAttribute(10)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(10)))]
+            [DispIdAttribute(10)]
             set;
         }
 
-        [DispIdAttribute(((int)(11)))]
+        [DispIdAttribute(11)]
         public virtual extern int CaptureRate {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(11)))]
+            [DispIdAttribute(11)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(11)))]
+            [DispIdAttribute(11)]
             set;
         }
 
-        [DispIdAttribute(((int)(12)))]
+        [DispIdAttribute(12)]
         public virtual extern bool PreviewScale {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(12)))]
+            [DispIdAttribute(12)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(12)))]
+            [DispIdAttribute(12)]
             set;
         }
 
-        [DispIdAttribute(((int)(13)))]
+        [DispIdAttribute(13)]
         public virtual extern int VideoDeviceToUse {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(13)))]
+            [DispIdAttribute(13)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(13)))]
+            [DispIdAttribute(13)]
             set;
         }
 
-        [DispIdAttribute(((int)(14)))]
+        [DispIdAttribute(14)]
         public virtual extern int AudioDeviceToUse {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(14)))]
+            [DispIdAttribute(14)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(14)))]
+            [DispIdAttribute(14)]
             set;
         }
 
-        [DispIdAttribute(((int)(15)))]
+        [DispIdAttribute(15)]
         public virtual extern bool ServerMode {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(15)))]
+            [DispIdAttribute(15)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(15)))]
+            [DispIdAttribute(15)]
             set;
         }
 
-        [DispIdAttribute(((int)(16)))]
+        [DispIdAttribute(16)]
         public virtual extern int ServerPort {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(16)))]
+            [DispIdAttribute(16)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(16)))]
+            [DispIdAttribute(16)]
             set;
         }
 
-        [DispIdAttribute(((int)(17)))]
+        [DispIdAttribute(17)]
         public virtual extern int VideoCodecToUse {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(17)))]
+            [DispIdAttribute(17)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(17)))]
+            [DispIdAttribute(17)]
             set;
         }
 
-        [DispIdAttribute(((int)(18)))]
+        [DispIdAttribute(18)]
         public virtual extern int AudioCodecToUse {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(18)))]
+            [DispIdAttribute(18)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(18)))]
+            [DispIdAttribute(18)]
             set;
         }
 
-        [DispIdAttribute(((int)(19)))]
+        [DispIdAttribute(19)]
         public virtual extern int GetVideoDeviceCount {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(19)))]
+            [DispIdAttribute(19)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(19)))]
+            [DispIdAttribute(19)]
             set;
         }
 
-        [DispIdAttribute(((int)(20)))]
+        [DispIdAttribute(20)]
         public virtual extern int GetAudioDeviceCount {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(20)))]
+            [DispIdAttribute(20)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(20)))]
+            [DispIdAttribute(20)]
             set;
         }
 
-        [DispIdAttribute(((int)(21)))]
+        [DispIdAttribute(21)]
         public virtual extern bool IsCapturing {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(21)))]
+            [DispIdAttribute(21)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(21)))]
+            [DispIdAttribute(21)]
             set;
         }
 
-        [DispIdAttribute(((int)(22)))]
+        [DispIdAttribute(22)]
         public virtual extern string DirectXVersion {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
             [return: MarshalAs(UnmanagedType.BStr)]
-            [DispIdAttribute(((int)(22)))]
+            [DispIdAttribute(22)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
             [param: MarshalAs(UnmanagedType.BStr)]
-            [DispIdAttribute(((int)(22)))]
+            [DispIdAttribute(22)]
             set;
         }
 
-        [DispIdAttribute(((int)(23)))]
+        [DispIdAttribute(23)]
         public virtual extern int GetVideoCodecCount {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(23)))]
+            [DispIdAttribute(23)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(23)))]
+            [DispIdAttribute(23)]
             set;
         }
 
-        [DispIdAttribute(((int)(24)))]
+        [DispIdAttribute(24)]
         public virtual extern int GetAudioCodecCount {
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(24)))]
+            [DispIdAttribute(24)]
             get;
             [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-            [DispIdAttribute(((int)(24)))]
+            [DispIdAttribute(24)]
             set;
         }
 
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         [SpecialNameAttribute()]
-        [DispIdAttribute(((int)(65)))]
+        [DispIdAttribute(65)]
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string get_GetVideoDeviceName(int Index);
 
@@ -276,189 +276,189 @@ namespace VIDEOCAPXLib {
         public virtual extern event _DVideoCapXEvents_PlayerEndEventHandler PlayerEnd;
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(25)))]
+        [DispIdAttribute(25)]
         public virtual extern bool CopyFrame();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(26)))]
+        [DispIdAttribute(26)]
         public virtual extern bool SaveFrame([MarshalAsAttribute(UnmanagedType.BStr)] string filename);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(27)))]
+        [DispIdAttribute(27)]
         public virtual extern bool StartCapture();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(28)))]
+        [DispIdAttribute(28)]
         public virtual extern bool StopCapture();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(29)))]
+        [DispIdAttribute(29)]
         public virtual extern bool SetVideoFormat(int width, int height);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(30)))]
+        [DispIdAttribute(30)]
         public virtual extern int GetCapStatus(out int ImageWidth, out int ImageHeight, out int CurrentVideoFrame, out int CurrentVideoFramesDropped, out int CurrentTimeElapsedMS, out int fCapturingNow);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(31)))]
+        [DispIdAttribute(31)]
         [return: MarshalAs(UnmanagedType.Interface)]
         public virtual extern stdole.StdPicture GrabFrame();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(32)))]
+        [DispIdAttribute(32)]
         public virtual extern bool SaveFrameJPG([MarshalAsAttribute(UnmanagedType.BStr)] string filename, int quality);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(33)))]
+        [DispIdAttribute(33)]
         public virtual extern bool UploadFrame([MarshalAsAttribute(UnmanagedType.BStr)] string server, [MarshalAsAttribute(UnmanagedType.BStr)] string username, [MarshalAsAttribute(UnmanagedType.BStr)] string password, [MarshalAsAttribute(UnmanagedType.BStr)] string path, [MarshalAsAttribute(UnmanagedType.BStr)] string filename, int port, int quality);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(34)))]
+        [DispIdAttribute(34)]
         public virtual extern bool GetAudioFormat(ref int FmtTag, ref int nChannels, ref int nSamplesPerSec, ref int nAvgBytesPerSec, ref int nBlockAlign, ref int wBitsPerSample);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(35)))]
+        [DispIdAttribute(35)]
         public virtual extern bool SetAudioFormat(int FmtTag, int nChannels, int nSamplesPerSec, int nAvgBytesPerSec, int nBlockAlign, int nBitsPerSample);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(36)))]
+        [DispIdAttribute(36)]
         public virtual extern int DetectMotion();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         [SpecialNameAttribute()]
-        [DispIdAttribute(((int)(66)))]
+        [DispIdAttribute(66)]
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string get_GetAudioDeviceName(int Index);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(37)))]
+        [DispIdAttribute(37)]
         public virtual extern int AllocCapFile(int FileSizeMb);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(38)))]
+        [DispIdAttribute(38)]
         public virtual extern int CopyCaptureFile([MarshalAsAttribute(UnmanagedType.BStr)] string New);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(39)))]
+        [DispIdAttribute(39)]
         public virtual extern int RecompressAVI([MarshalAsAttribute(UnmanagedType.BStr)] string SrcFile, [MarshalAsAttribute(UnmanagedType.BStr)] string DestFile);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         [SpecialNameAttribute()]
-        [DispIdAttribute(((int)(67)))]
+        [DispIdAttribute(67)]
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string get_GetVideoCodecName(int nIndex);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         [SpecialNameAttribute()]
-        [DispIdAttribute(((int)(68)))]
+        [DispIdAttribute(68)]
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string get_GetAudioCodecName(int Index);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(40)))]
+        [DispIdAttribute(40)]
         [return: MarshalAs(UnmanagedType.Struct)]
         public virtual extern object GetRGB();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(41)))]
+        [DispIdAttribute(41)]
         public virtual extern int SetTextOverlay(int Index, [MarshalAs(UnmanagedType.BStr)] string Caption, int X, int Y, [MarshalAs(UnmanagedType.BStr)] string FontName, int FontSize, int FColor, int BColor);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(42)))]
+        [DispIdAttribute(42)]
         [return: MarshalAs(UnmanagedType.Interface)]
         public virtual extern stdole.StdPicture Acquire();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(43)))]
+        [DispIdAttribute(43)]
         public virtual extern int SelectSource();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(44)))]
+        [DispIdAttribute(44)]
         public virtual extern int SetCrop(int X, int Y, int W, int H);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(45)))]
+        [DispIdAttribute(45)]
         public virtual extern int GetVideoFormat(ref int width, ref int height);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(46)))]
+        [DispIdAttribute(46)]
         public virtual extern int SavePictureJPG([MarshalAs(UnmanagedType.Interface)] stdole.StdPicture Picture, [MarshalAs(UnmanagedType.BStr)] string filename, int quality);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(47)))]
+        [DispIdAttribute(47)]
         [return: MarshalAs(UnmanagedType.Interface)]
         public virtual extern stdole.StdPicture ReceiveFrame([MarshalAs(UnmanagedType.BStr)] string ServerName);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(48)))]
+        [DispIdAttribute(48)]
         public virtual extern int ShowVideoSourceDlg();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(49)))]
+        [DispIdAttribute(49)]
         public virtual extern int ShowVideoFormatDlg();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(50)))]
+        [DispIdAttribute(50)]
         public virtual extern int ShowVideoCodecDlg();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(51)))]
+        [DispIdAttribute(51)]
         public virtual extern int ShowAudioCodecDlg();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(52)))]
+        [DispIdAttribute(52)]
         public virtual extern int ShowAudioSourceDlg();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(53)))]
+        [DispIdAttribute(53)]
         public virtual extern int ShowAudioFormatDlg();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(54)))]
+        [DispIdAttribute(54)]
         public virtual extern int PlayerOpen([MarshalAsAttribute(UnmanagedType.BStr)] string filename);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(55)))]
+        [DispIdAttribute(55)]
         public virtual extern int PlayerClose();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(56)))]
+        [DispIdAttribute(56)]
         public virtual extern int PlayerStart();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(57)))]
+        [DispIdAttribute(57)]
         public virtual extern int PlayerStop();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(58)))]
+        [DispIdAttribute(58)]
         public virtual extern int PlayerGetVideoSize(ref int width, ref int height);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(59)))]
+        [DispIdAttribute(59)]
         public virtual extern int PlayerSetMute(int Mute);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(60)))]
+        [DispIdAttribute(60)]
         public virtual extern int PlayerGetPos();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(61)))]
+        [DispIdAttribute(61)]
         public virtual extern int PlayerSetPos(int PosMS);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(62)))]
+        [DispIdAttribute(62)]
         public virtual extern int PlayerSetFullScreen(int Full);
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(63)))]
+        [DispIdAttribute(63)]
         public virtual extern int PlayerGetLenMS();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(64)))]
+        [DispIdAttribute(64)]
         public virtual extern int GetFrameAsHBITMAP();
         
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        [DispIdAttribute(((int)(-552)))]
+        [DispIdAttribute(-552)]
         public virtual extern void AboutBox();
     }
 }

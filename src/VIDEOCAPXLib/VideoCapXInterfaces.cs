@@ -4,7 +4,7 @@ namespace VIDEOCAPXLib
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
 
-    [ComImport, InterfaceType((short) 2), TypeLibType((short) 0x1010), Guid("912FB005-DD9A-11D3-BD8D-DAAFCB8D9378")]
+    [ComImport, InterfaceType(2), TypeLibType(0x1010), Guid("912FB005-DD9A-11D3-BD8D-DAAFCB8D9378")]
     public interface _DVideoCapX
     {
         [DispId(1)]
@@ -155,7 +155,7 @@ namespace VIDEOCAPXLib
         void AboutBox();
     }
 
-    [ComImport, TypeLibType((short) 0x1000), Guid("912FB006-DD9A-11D3-BD8D-DAAFCB8D9378"), InterfaceType((short) 2)]
+    [ComImport, TypeLibType(0x1000), Guid("912FB006-DD9A-11D3-BD8D-DAAFCB8D9378"), InterfaceType(2)]
     public interface _DVideoCapXEvents
     {
         [DispId(1), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
@@ -177,7 +177,7 @@ namespace VIDEOCAPXLib
     {
     }
 
-    [ComVisible(false), TypeLibType((short) 0x10)]
+    [ComVisible(false), TypeLibType(0x10)]
     public interface _DVideoCapXEvents_Event
     {
         event _DVideoCapXEvents_CaptureStartEventHandler CaptureStart;
