@@ -10,11 +10,11 @@ namespace AxVIDEOCAPXLib
     [DefaultEvent("CaptureStart"), DesignTimeVisible(true), AxHost.ClsidAttribute("{912fb007-dd9a-11d3-bd8d-daafcb8d9378}")]
     public class AxVideoCapX : AxHost
     {
-        private _DVideoCapXEvents_ConnectionRequestEventHandler _DVideoCapXEvents_ConnectionRequestEvent;
+        private _DVideoCapXEvents_ConnectionRequestEventHandler eventConnectionRequest;
         private AxVideoCapXEventMulticaster eventMulticaster;
-        private EventHandler eventplayerend;
+        private EventHandler eventPlayerEnd;
         private EventHandler eventDblClick;
-        private EventHandler eventEventClick;
+        private EventHandler eventClickEvent;
         private EventHandler eventCaptureEnd;
         private EventHandler eventCaptureStart;
         private ConnectionPointCookie cookie;
@@ -25,12 +25,12 @@ namespace AxVIDEOCAPXLib
             [MethodImpl(MethodImplOptions.Synchronized)]
             add
             {
-                this.eventplayerend = (EventHandler) Delegate.Combine(this.eventplayerend, value);
+                this.eventPlayerEnd = (EventHandler) Delegate.Combine(this.eventPlayerEnd, value);
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove
             {
-                this.eventplayerend = (EventHandler) Delegate.Remove(this.eventplayerend, value);
+                this.eventPlayerEnd = (EventHandler) Delegate.Remove(this.eventPlayerEnd, value);
             }
         }
 
@@ -39,12 +39,12 @@ namespace AxVIDEOCAPXLib
             [MethodImpl(MethodImplOptions.Synchronized)]
             add
             {
-                this._DVideoCapXEvents_ConnectionRequestEvent = (_DVideoCapXEvents_ConnectionRequestEventHandler) Delegate.Combine(this._DVideoCapXEvents_ConnectionRequestEvent, value);
+                this.eventConnectionRequest = (_DVideoCapXEvents_ConnectionRequestEventHandler) Delegate.Combine(this.eventConnectionRequest, value);
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove
             {
-                this._DVideoCapXEvents_ConnectionRequestEvent = (_DVideoCapXEvents_ConnectionRequestEventHandler) Delegate.Remove(this._DVideoCapXEvents_ConnectionRequestEvent, value);
+                this.eventConnectionRequest = (_DVideoCapXEvents_ConnectionRequestEventHandler) Delegate.Remove(this.eventConnectionRequest, value);
             }
         }
 
@@ -67,12 +67,12 @@ namespace AxVIDEOCAPXLib
             [MethodImpl(MethodImplOptions.Synchronized)]
             add
             {
-                this.eventEventClick = (EventHandler) Delegate.Combine(this.eventEventClick, value);
+                this.eventClickEvent = (EventHandler) Delegate.Combine(this.eventClickEvent, value);
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove
             {
-                this.eventEventClick = (EventHandler) Delegate.Remove(this.eventEventClick, value);
+                this.eventClickEvent = (EventHandler) Delegate.Remove(this.eventClickEvent, value);
             }
         }
 
@@ -138,17 +138,17 @@ namespace AxVIDEOCAPXLib
 
         internal void RaiseOnPlayerEnd(object sender, EventArgs e)
         {
-            if (this.eventplayerend != null)
+            if (this.eventPlayerEnd != null)
             {
-                this.eventplayerend(sender, e);
+                this.eventPlayerEnd(sender, e);
             }
         }
 
         internal void RaiseOnConnectionRequest(object sender, _DVideoCapXEvents_ConnectionRequestEvent e)
         {
-            if (this._DVideoCapXEvents_ConnectionRequestEvent != null)
+            if (this.eventConnectionRequest != null)
             {
-                this._DVideoCapXEvents_ConnectionRequestEvent(sender, e);
+                this.eventConnectionRequest(sender, e);
             }
         }
 
@@ -162,9 +162,9 @@ namespace AxVIDEOCAPXLib
 
         internal void RaiseOnClickEvent(object sender, EventArgs e)
         {
-            if (this.eventEventClick != null)
+            if (this.eventClickEvent != null)
             {
-                this.eventEventClick(sender, e);
+                this.eventClickEvent(sender, e);
             }
         }
 
