@@ -124,7 +124,7 @@ Public Class UploadModeTests
 	Public Sub UploadStopsMonitoringWhenTheSpaceRunsOutOrTheAccountExpires()
 		Account("small", "pw", True, 1000, 0)
 		Begin("small", "pw")
-		PumpUntil(Function() wizard.loginStatusLabel.Text = "Space limit exceeded.")
+		PumpUntil(Function() wizard.loginStatusLabel.Text = "Space limit exceeded." AndAlso Log.EndsWith("Disconnected" & vbNewLine))
 		Assert.False(wizard.monitorButton.Enabled)
 		Assert.False(wizard.uploadMotionTimer.Enabled)
 		Assert.Contains("has been exceeded.", Log)
@@ -138,8 +138,12 @@ Public Class UploadModeTests
 		Assert.Equal("BEGIN MONITORING", wizard.monitorButton.Text)
 		Assert.False(wizard.uploadMotionTimer.Enabled)
 
+		' The test starts this upload itself, so that no tick of the timer starts another one meanwhile.
 		Account("nospace", "pw", True, 0, 0)
 		Begin("nospace", "pw")
+		wizard.pendingUploadTimer.Enabled = False
+		PumpUntil(Function() Files("Pending").Any(Function(photo) Path.GetFileName(photo).StartsWith("nospace")))
+		GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(wizard.pendingUploadTimer, {EventArgs.Empty})
 		PumpUntil(Function() Log.Contains("Error writing space allocations."))
 		PumpUntil(Function() Log.EndsWith("Disconnected" & vbNewLine & "A problem occured when attempting to add filename to database" & vbNewLine))
 		Assert.Equal("BEGIN MONITORING", wizard.monitorButton.Text)
