@@ -115,7 +115,7 @@ Public Class FreeModeTests
 		Dim still As Integer = photos().Length
 		Pump(1000)
 		Assert.Equal(still, photos().Length)
-		wizard.regularPhotoTimer.GetType().GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(wizard.regularPhotoTimer, {EventArgs.Empty})
+		Tick(wizard.regularPhotoTimer)
 		Assert.Equal(still + 1, photos().Length)
 
 		wizard.monitorButton.PerformClick()

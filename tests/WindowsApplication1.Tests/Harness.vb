@@ -60,6 +60,11 @@ Friend Module Harness
 		answer = handler
 	End Sub
 
+	' What a tick of the timer does, run now, as its own tick runs it.
+	Public Sub Tick(ByVal timer As Timer)
+		GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, {EventArgs.Empty})
+	End Sub
+
 	Public Function Field(ByVal owner As Object, ByVal name As String) As Object
 		Dim type As Type = owner.GetType()
 		Do While type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance) Is Nothing

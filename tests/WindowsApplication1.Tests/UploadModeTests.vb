@@ -108,12 +108,11 @@ Public Class UploadModeTests
 
 		' A photo taken while an upload waits on the window keeps its own name, and each photo reaches the server.
 		Dim before As Integer = Files("Sent").Length
-		Dim tick As Reflection.MethodInfo = GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 		Threading.Thread.Sleep(1000)
-		tick.Invoke(wizard.regularPhotoTimer, {EventArgs.Empty})
-		tick.Invoke(wizard.pendingUploadTimer, {EventArgs.Empty})
+		Tick(wizard.regularPhotoTimer)
+		Tick(wizard.pendingUploadTimer)
 		Threading.Thread.Sleep(2000)
-		tick.Invoke(wizard.regularPhotoTimer, {EventArgs.Empty})
+		Tick(wizard.regularPhotoTimer)
 		PumpUntil(Function() Files("Sent").Length = before + 2 AndAlso Files("Pending").Length = 0)
 		For Each sent In Files("Sent")
 			Assert.Equal(File.ReadAllBytes(sent), File.ReadAllBytes(Path.Combine(Environment.GetEnvironmentVariable("STUB_FTP_DIR"), Path.GetFileName(sent))))
@@ -143,7 +142,7 @@ Public Class UploadModeTests
 		Begin("nospace", "pw")
 		wizard.pendingUploadTimer.Enabled = False
 		PumpUntil(Function() Files("Pending").Any(Function(photo) Path.GetFileName(photo).StartsWith("nospace")))
-		GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(wizard.pendingUploadTimer, {EventArgs.Empty})
+		Tick(wizard.pendingUploadTimer)
 		PumpUntil(Function() Log.Contains("Error writing space allocations."))
 		PumpUntil(Function() Log.EndsWith("Disconnected" & vbNewLine & "A problem occured when attempting to add filename to database" & vbNewLine))
 		Assert.Equal("BEGIN MONITORING", wizard.monitorButton.Text)
@@ -156,9 +155,8 @@ Public Class UploadModeTests
 		Account("idle", "pw", True, 50000000, 0)
 		wizard.cams.SelectedIndex = 1
 		Begin("idle", "pw")
-		Dim tick As Reflection.MethodInfo = GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-		tick.Invoke(wizard.inactivityTimer, {EventArgs.Empty})
-		tick.Invoke(wizard.inactivityTimer, {EventArgs.Empty})
+		Tick(wizard.inactivityTimer)
+		Tick(wizard.inactivityTimer)
 		Assert.Contains("Inactivity confirmed. Closing connections", Log)
 		Assert.Contains("Motion sensing active..", Log)
 
